@@ -45,8 +45,6 @@ Partial Public Class Form1
         CUMA_GROUPBOX.Visible = False
         CUMARTESI_GROUPBOX.Visible = False
         PAZAR_GROUPBOX.Visible = False
-
-        Dim Color As Color
     End Sub
 
     '    ***AC_KAPA KUTULARINI GIZLE***
