@@ -189,7 +189,7 @@ Partial Public Class Form1
 
                 ATVP_SIRA_NUMARASI = New Label
                 ' Row numbers below 10 get a leading zero, e.g. "07".
-                If T < 10 Then ATVP_SIRA_NUMARASI.Text = "0" & (T.ToString) Else : ATVP_SIRA_NUMARASI.Text = (T.ToString)
+                If T < 10 Then ATVP_SIRA_NUMARASI.Text = "0" & (T.ToString) Else ATVP_SIRA_NUMARASI.Text = (T.ToString)
                 ATVP_SIRA_NUMARASI.Name = "PAZARTESILABEL" & T.ToString
                 If T < 10 Then ATVP_SIRA_NUMARASI.Location = New Point(labelX - 2, yPosition + 20)
                 If T >= 10 Then ATVP_SIRA_NUMARASI.Location = New Point(labelX - 2, yPosition + 20)

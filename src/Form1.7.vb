@@ -399,10 +399,13 @@ Partial Public Class Form1
         ' The port list is rebuilt each time the dropdown opens.
         COMPORT_AYARLA()
     End Sub
+    Private Sub SIFIRLA_BT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SIFIRLA_BT.Click
+        SIFIRLA()
+    End Sub
+
     ''' <summary>
-    ''' Resets only Monday, Friday, Saturday and Sunday. Their 24 on and off boxes become
-    ''' "00:00:00", their count index becomes 24, and those four days are saved. Tuesday through
-    ''' Thursday are left unchanged.
+    ''' Resets all seven days. Their 24 on and off boxes become "00:00:00", their count index
+    ''' becomes 24, and every day is saved.
     ''' </summary>
     Private Sub SIFIRLA()
 
@@ -415,17 +418,29 @@ Partial Public Class Form1
             CUMA_KAP_SAAT_MTB(X).Text = "00:00:00"
             CUMA_AC_SAAT_MTB(X).Text = "00:00:00"
             CUMARTESI_KAP_SAAT_MTB(X).Text = "00:00:00"
+            SALI_AC_SAAT_MTB(X).Text = "00:00:00"
+            SALI_KAP_SAAT_MTB(X).Text = "00:00:00"
+            CARSAMBA_AC_SAAT_MTB(X).Text = "00:00:00"
+            CARSAMBA_KAP_SAAT_MTB(X).Text = "00:00:00"
+            PERSEMBE_AC_SAAT_MTB(X).Text = "00:00:00"
+            PERSEMBE_KAP_SAAT_MTB(X).Text = "00:00:00"
         Next
         ' Index 24 requires each of these lists to hold at least 25 items.
         PAZARTESI_AC_KAPA_ADET.SelectedIndex = 24
         CUMA_AC_KAPA_ADET.SelectedIndex = 24
         CUMARTESI_AC_KAPA_ADET.SelectedIndex = 24
         PAZAR_AC_KAPA_ADET.SelectedIndex = 24
+        SALI_AC_KAPA_ADET.SelectedIndex = 24
+        CARSAMBA_AC_KAPA_ADET.SelectedIndex = 24
+        PERSEMBE_AC_KAPA_ADET.SelectedIndex = 24
 
         PAZARTESI_KAYDET()
         CUMA_KAYDET()
         CUMARTESI_KAYDET()
         PAZAR_KAYDET()
+        SALI_KAYDET()
+        CARSAMBA_KAYDET()
+        PERSEMBE_KAYDET()
 
 
     End Sub

@@ -38,6 +38,7 @@ Partial Class Form1
         Me.CARSAMBA_AC_KAPA_ADET = New System.Windows.Forms.ComboBox()
         Me.SALI_AC_KAPA_ADET = New System.Windows.Forms.ComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
+        Me.SIFIRLA_BT = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Label5
@@ -344,6 +345,17 @@ Partial Class Form1
         Me.Label1.Text = "GÜNLER"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
+        'SIFIRLA_BT
+        '
+        Me.SIFIRLA_BT.BackColor = System.Drawing.Color.DodgerBlue
+        Me.SIFIRLA_BT.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.SIFIRLA_BT.Location = New System.Drawing.Point(8, 341)
+        Me.SIFIRLA_BT.Name = "SIFIRLA_BT"
+        Me.SIFIRLA_BT.Size = New System.Drawing.Size(95, 41)
+        Me.SIFIRLA_BT.TabIndex = 461
+        Me.SIFIRLA_BT.Text = "SIFIRLA"
+        Me.SIFIRLA_BT.UseVisualStyleBackColor = False
+        '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
@@ -351,6 +363,7 @@ Partial Class Form1
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.BackColor = System.Drawing.SystemColors.ActiveCaption
         Me.ClientSize = New System.Drawing.Size(812, 389)
+        Me.Controls.Add(Me.SIFIRLA_BT)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.SALI_AC_KAPA_ADET)
         Me.Controls.Add(Me.CARSAMBA_AC_KAPA_ADET)
@@ -395,4 +408,5 @@ Partial Class Form1
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents PAZAR_AC_KAPA_ADET As System.Windows.Forms.ComboBox
+    Friend WithEvents SIFIRLA_BT As System.Windows.Forms.Button
 End Class
