@@ -62,7 +62,7 @@ Public Module Program
         Return Find(Of ComboBox)(form, day & "_AC_KAPA_ADET")
     End Function
 
-    ''' <summary>A day's boxes, labels and header pairs, as the DIZ routines keep them in the form's arrays.</summary>
+    ''' <summary>A day's panel, boxes or labels, as the DIZ routines keep them in the form's fields.</summary>
     Public Function Field(Of T)(ByVal form As Form1, ByVal name As String) As T
         Return DirectCast(GetType(Form1).GetField(name).GetValue(form), T)
     End Function
