@@ -53,13 +53,14 @@ Partial Public Class Form1
 
     Private Sub PAZARTESI_YUKLEME()
         'dosyamızı okumaya aç
+        If Not IO.File.Exists(Application.StartupPath + "\AC_KAPA_KAYITLAR\PAZARTESI.txt") Then Exit Sub
         FileOpen(1, Application.StartupPath + "\AC_KAPA_KAYITLAR\PAZARTESI.txt", OpenMode.Input)
         Dim i As Integer
 
         'masked text boxlara değerleri attık
         For i = 1 To 24
             ' File number 1 is shared by every load and save routine, so each must close its file
-            ' before the next one opens. A missing file raises an error here.
+            ' before the next one opens. A missing file is skipped above.
             Input(1, PAZARTESI_AC_SAAT_MTB(i).Text)
         Next
 
@@ -198,6 +199,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub SALI_YUKLEME()
         'dosyamızı okumaya aç
+        If Not IO.File.Exists(Application.StartupPath + "\AC_KAPA_KAYITLAR\SALI.txt") Then Exit Sub
         FileOpen(1, Application.StartupPath + "\AC_KAPA_KAYITLAR\SALI.txt", OpenMode.Input)
         Dim i As Integer
 

@@ -126,6 +126,7 @@ Partial Public Class Form1
         ' File layout: 24 opening texts, then 24 closing texts, then the count index. Reading must
         ' follow exactly the order CARSAMBA_KAYDET writes. File number 1 is fixed, so no other
         ' file may be open on number 1 meanwhile.
+        If Not IO.File.Exists(Application.StartupPath & "\AC_KAPA_KAYITLAR\CARSAMBA.txt") Then Exit Sub
         FileOpen(1, Application.StartupPath & "\AC_KAPA_KAYITLAR\CARSAMBA.txt", OpenMode.Input)
 
         For a = 1 To 24 Step 1
@@ -277,6 +278,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub PERSEMBE_YUKLEME()
 
+        If Not IO.File.Exists(Application.StartupPath & "\AC_KAPA_KAYITLAR\PERSEMBE.txt") Then Exit Sub
         FileOpen(1, Application.StartupPath & "\AC_KAPA_KAYITLAR\PERSEMBE.txt", OpenMode.Input)
 
         For a = 1 To 24 Step 1
@@ -418,6 +420,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub CUMA_YUKLEME()
 
+        If Not IO.File.Exists(Application.StartupPath & "\AC_KAPA_KAYITLAR\CUMA.txt") Then Exit Sub
         FileOpen(1, Application.StartupPath & "\AC_KAPA_KAYITLAR\CUMA.txt", OpenMode.Input)
 
         For a = 1 To 24 Step 1

@@ -47,6 +47,7 @@ Partial Public Class Form1
     Private Sub CUMARTESI_YUKLEME()
         ' Every load and save uses file number 1, so each closes it before returning, and two of
         ' them can't run nested.
+        If Not IO.File.Exists(Application.StartupPath + "\AC_KAPA_KAYITLAR\CUMARTESI.txt") Then Exit Sub
         FileOpen(1, Application.StartupPath + "\AC_KAPA_KAYITLAR\CUMARTESI.txt", OpenMode.Input)
 
         For I = 1 To 24
@@ -87,6 +88,7 @@ Partial Public Class Form1
     ' PAZAR ' 
 
     Private Sub PAZAR_YUKLEME()
+        If Not IO.File.Exists(Application.StartupPath + "\AC_KAPA_KAYITLAR\PAZAR.txt") Then Exit Sub
         FileOpen(1, Application.StartupPath + "\AC_KAPA_KAYITLAR\PAZAR.txt", OpenMode.Input)
 
         For I = 1 To 24

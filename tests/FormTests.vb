@@ -25,6 +25,18 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub Start_WithoutDayFiles_StillShowsMondayOnly()
+        DeleteDayFiles()
+        Using form As New Form1()
+            form.Show()
+            Pump(200)
+            Assert.True(form.PAZARTESI_GROUPBOX.Visible)
+            Assert.True(Combo(form, "PAZARTESI").Enabled)
+            Assert.False(form.SALI_GROUPBOX.Visible Or Combo(form, "SALI").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DayButton_SavesTheOtherDaysAndShowsOnlyItsOwn()
         Using form = OpenForm()
             form.PAZARTESI_AC_SAAT_MTB(1).Text = "06:45:00"
