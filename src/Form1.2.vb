@@ -162,16 +162,16 @@ Partial Public Class Form1
         For MOR_YASMIN = 1 To 24
 
 
-            ' Each part is read from fixed character positions, so the text must be at least eight
-            ' characters in HH:MM:SS form; "07:30:05" gives hour 7, minute 30, second 5. Val turns
-            ' a non-digit character into 0.
-            PAZARTESI_AC_SAAT(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text(0)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text(1))
-            PAZARTESI_AC_DAK(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text(3)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text(4))
-            PAZARTESI_AC_SN(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text(6)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text(7))
+            ' Each part is read from fixed character positions of the HH:MM:SS text, padded to eight
+            ' characters; "07:30:05" gives hour 7, minute 30, second 5. Val turns a non-digit or
+            ' missing character into 0.
+            PAZARTESI_AC_SAAT(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(0)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(1))
+            PAZARTESI_AC_DAK(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(3)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(4))
+            PAZARTESI_AC_SN(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(6)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(7))
 
-            PAZARTESI_KAP_SAAT(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text(0)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text(1))
-            PAZARTESI_KAP_DAK(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text(3)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text(4))
-            PAZARTESI_KAP_SN(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text(6)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text(7))
+            PAZARTESI_KAP_SAAT(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(0)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(1))
+            PAZARTESI_KAP_DAK(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(3)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(4))
+            PAZARTESI_KAP_SN(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(6)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(7))
 
             ' ARALIK HATALARI
             If PAZARTESI_AC_SAAT(MOR_YASMIN) > 23 Or PAZARTESI_AC_DAK(MOR_YASMIN) > 59 Or PAZARTESI_AC_SN(MOR_YASMIN) > 59 Then

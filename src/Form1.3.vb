@@ -94,14 +94,14 @@ Partial Public Class Form1
 
             ' Reads fixed character positions of an "HH:mm:ss" text: 0-1 hour, 3-4 minute, 6-7
             ' second. This is the same layout the D2 formatting writes. Example: "07:45:30" gives
-            ' 0*10+7=7, 4*10+5=45 and 3*10+0=30. Text shorter than 8 characters throws on
-            ' indexing. A blank or non-digit character counts as 0 through Val.
-            SALI_AC_SAAT(i) = (Val(SALI_AC_SAAT_MTB(i).Text(0)) * 10) + Val(SALI_AC_SAAT_MTB(i).Text(1))
-            SALI_AC_DAK(i) = (Val(SALI_AC_SAAT_MTB(i).Text(3)) * 10) + Val(SALI_AC_SAAT_MTB(i).Text(4))
-            SALI_AC_SN(i) = (Val(SALI_AC_SAAT_MTB(i).Text(6)) * 10) + Val(SALI_AC_SAAT_MTB(i).Text(7))
-            SALI_KAP_SAAT(i) = (Val(SALI_KAP_SAAT_MTB(i).Text(0)) * 10) + Val(SALI_KAP_SAAT_MTB(i).Text(1))
-            SALI_KAP_DAK(i) = (Val(SALI_KAP_SAAT_MTB(i).Text(3)) * 10) + Val(SALI_KAP_SAAT_MTB(i).Text(4))
-            SALI_KAP_SN(i) = (Val(SALI_KAP_SAAT_MTB(i).Text(6)) * 10) + Val(SALI_KAP_SAAT_MTB(i).Text(7))
+            ' 0*10+7=7, 4*10+5=45 and 3*10+0=30. Text shorter than 8 characters is padded
+            ' with blanks. A blank or non-digit character counts as 0 through Val.
+            SALI_AC_SAAT(i) = (Val(SALI_AC_SAAT_MTB(i).Text.PadRight(8)(0)) * 10) + Val(SALI_AC_SAAT_MTB(i).Text.PadRight(8)(1))
+            SALI_AC_DAK(i) = (Val(SALI_AC_SAAT_MTB(i).Text.PadRight(8)(3)) * 10) + Val(SALI_AC_SAAT_MTB(i).Text.PadRight(8)(4))
+            SALI_AC_SN(i) = (Val(SALI_AC_SAAT_MTB(i).Text.PadRight(8)(6)) * 10) + Val(SALI_AC_SAAT_MTB(i).Text.PadRight(8)(7))
+            SALI_KAP_SAAT(i) = (Val(SALI_KAP_SAAT_MTB(i).Text.PadRight(8)(0)) * 10) + Val(SALI_KAP_SAAT_MTB(i).Text.PadRight(8)(1))
+            SALI_KAP_DAK(i) = (Val(SALI_KAP_SAAT_MTB(i).Text.PadRight(8)(3)) * 10) + Val(SALI_KAP_SAAT_MTB(i).Text.PadRight(8)(4))
+            SALI_KAP_SN(i) = (Val(SALI_KAP_SAAT_MTB(i).Text.PadRight(8)(6)) * 10) + Val(SALI_KAP_SAAT_MTB(i).Text.PadRight(8)(7))
 
             ' Only upper bounds are tested, because two digit characters can never give a negative
             ' value. The first bad box shows a message, sets HATA to 1 and leaves. Later rows are
@@ -250,12 +250,12 @@ Partial Public Class Form1
 
         For i = 1 To 24
 
-            CARSAMBA_AC_SAAT(i) = (Val(CARSAMBA_AC_SAAT_MTB(i).Text(0)) * 10) + Val(CARSAMBA_AC_SAAT_MTB(i).Text(1))
-            CARSAMBA_AC_DAK(i) = (Val(CARSAMBA_AC_SAAT_MTB(i).Text(3)) * 10) + Val(CARSAMBA_AC_SAAT_MTB(i).Text(4))
-            CARSAMBA_AC_SN(i) = (Val(CARSAMBA_AC_SAAT_MTB(i).Text(6)) * 10) + Val(CARSAMBA_AC_SAAT_MTB(i).Text(7))
-            CARSAMBA_KAP_SAAT(i) = (Val(CARSAMBA_KAP_SAAT_MTB(i).Text(0)) * 10) + Val(CARSAMBA_KAP_SAAT_MTB(i).Text(1))
-            CARSAMBA_KAP_DAK(i) = (Val(CARSAMBA_KAP_SAAT_MTB(i).Text(3)) * 10) + Val(CARSAMBA_KAP_SAAT_MTB(i).Text(4))
-            CARSAMBA_KAP_SN(i) = (Val(CARSAMBA_KAP_SAAT_MTB(i).Text(6)) * 10) + Val(CARSAMBA_KAP_SAAT_MTB(i).Text(7))
+            CARSAMBA_AC_SAAT(i) = (Val(CARSAMBA_AC_SAAT_MTB(i).Text.PadRight(8)(0)) * 10) + Val(CARSAMBA_AC_SAAT_MTB(i).Text.PadRight(8)(1))
+            CARSAMBA_AC_DAK(i) = (Val(CARSAMBA_AC_SAAT_MTB(i).Text.PadRight(8)(3)) * 10) + Val(CARSAMBA_AC_SAAT_MTB(i).Text.PadRight(8)(4))
+            CARSAMBA_AC_SN(i) = (Val(CARSAMBA_AC_SAAT_MTB(i).Text.PadRight(8)(6)) * 10) + Val(CARSAMBA_AC_SAAT_MTB(i).Text.PadRight(8)(7))
+            CARSAMBA_KAP_SAAT(i) = (Val(CARSAMBA_KAP_SAAT_MTB(i).Text.PadRight(8)(0)) * 10) + Val(CARSAMBA_KAP_SAAT_MTB(i).Text.PadRight(8)(1))
+            CARSAMBA_KAP_DAK(i) = (Val(CARSAMBA_KAP_SAAT_MTB(i).Text.PadRight(8)(3)) * 10) + Val(CARSAMBA_KAP_SAAT_MTB(i).Text.PadRight(8)(4))
+            CARSAMBA_KAP_SN(i) = (Val(CARSAMBA_KAP_SAAT_MTB(i).Text.PadRight(8)(6)) * 10) + Val(CARSAMBA_KAP_SAAT_MTB(i).Text.PadRight(8)(7))
 
             If CARSAMBA_AC_SAAT(i) > 23 Or CARSAMBA_AC_DAK(i) > 59 Or CARSAMBA_AC_SN(i) > 59 Then
                 MessageBox.Show(" CARSAMBA listesinde " & i.ToString() & ". Açılış kutudaki Veri geçersiz! (Saat: 0-23, Dakika: 0-59, Saniye: 0-59)", "Aralık Hatası", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -393,12 +393,12 @@ Partial Public Class Form1
 
         For i = 1 To 24
 
-            PERSEMBE_AC_SAAT(i) = (Val(PERSEMBE_AC_SAAT_MTB(i).Text(0)) * 10) + Val(PERSEMBE_AC_SAAT_MTB(i).Text(1))
-            PERSEMBE_AC_DAK(i) = (Val(PERSEMBE_AC_SAAT_MTB(i).Text(3)) * 10) + Val(PERSEMBE_AC_SAAT_MTB(i).Text(4))
-            PERSEMBE_AC_SN(i) = (Val(PERSEMBE_AC_SAAT_MTB(i).Text(6)) * 10) + Val(PERSEMBE_AC_SAAT_MTB(i).Text(7))
-            PERSEMBE_KAP_SAAT(i) = (Val(PERSEMBE_KAP_SAAT_MTB(i).Text(0)) * 10) + Val(PERSEMBE_KAP_SAAT_MTB(i).Text(1))
-            PERSEMBE_KAP_DAK(i) = (Val(PERSEMBE_KAP_SAAT_MTB(i).Text(3)) * 10) + Val(PERSEMBE_KAP_SAAT_MTB(i).Text(4))
-            PERSEMBE_KAP_SN(i) = (Val(PERSEMBE_KAP_SAAT_MTB(i).Text(6)) * 10) + Val(PERSEMBE_KAP_SAAT_MTB(i).Text(7))
+            PERSEMBE_AC_SAAT(i) = (Val(PERSEMBE_AC_SAAT_MTB(i).Text.PadRight(8)(0)) * 10) + Val(PERSEMBE_AC_SAAT_MTB(i).Text.PadRight(8)(1))
+            PERSEMBE_AC_DAK(i) = (Val(PERSEMBE_AC_SAAT_MTB(i).Text.PadRight(8)(3)) * 10) + Val(PERSEMBE_AC_SAAT_MTB(i).Text.PadRight(8)(4))
+            PERSEMBE_AC_SN(i) = (Val(PERSEMBE_AC_SAAT_MTB(i).Text.PadRight(8)(6)) * 10) + Val(PERSEMBE_AC_SAAT_MTB(i).Text.PadRight(8)(7))
+            PERSEMBE_KAP_SAAT(i) = (Val(PERSEMBE_KAP_SAAT_MTB(i).Text.PadRight(8)(0)) * 10) + Val(PERSEMBE_KAP_SAAT_MTB(i).Text.PadRight(8)(1))
+            PERSEMBE_KAP_DAK(i) = (Val(PERSEMBE_KAP_SAAT_MTB(i).Text.PadRight(8)(3)) * 10) + Val(PERSEMBE_KAP_SAAT_MTB(i).Text.PadRight(8)(4))
+            PERSEMBE_KAP_SN(i) = (Val(PERSEMBE_KAP_SAAT_MTB(i).Text.PadRight(8)(6)) * 10) + Val(PERSEMBE_KAP_SAAT_MTB(i).Text.PadRight(8)(7))
 
             If PERSEMBE_AC_SAAT(i) > 23 Or PERSEMBE_AC_DAK(i) > 59 Or PERSEMBE_AC_SN(i) > 59 Then
                 MessageBox.Show(" PERSEMBE listesinde " & i.ToString() & ". Açılış kutudaki Veri geçersiz! (Saat: 0-23, Dakika: 0-59, Saniye: 0-59)", "Aralık Hatası", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -13,16 +13,16 @@ Partial Public Class Form1
 
         For I = 1 To 24
 
-            ' Text follows the mask's fixed "HH:MM:SS" layout, so characters 0-1, 3-4 and 6-7 are
-            ' the digit pairs. Val of each digit character gives its value, e.g. "07:30:05" gives
-            ' 7, 30 and 5.
-            CUMA_AC_SAAT(I) = (Val(CUMA_AC_SAAT_MTB(I).Text(0)) * 10) + Val(CUMA_AC_SAAT_MTB(I).Text(1))
-            CUMA_AC_DAK(I) = (Val(CUMA_AC_SAAT_MTB(I).Text(3)) * 10) + Val(CUMA_AC_SAAT_MTB(I).Text(4))
-            CUMA_AC_SN(I) = (Val(CUMA_AC_SAAT_MTB(I).Text(6)) * 10) + Val(CUMA_AC_SAAT_MTB(I).Text(7))
+            ' Text follows the mask's fixed "HH:MM:SS" layout, padded to eight characters, so
+            ' characters 0-1, 3-4 and 6-7 are the digit pairs. Val of each digit character gives its
+            ' value, e.g. "07:30:05" gives 7, 30 and 5, and a missing digit counts as 0.
+            CUMA_AC_SAAT(I) = (Val(CUMA_AC_SAAT_MTB(I).Text.PadRight(8)(0)) * 10) + Val(CUMA_AC_SAAT_MTB(I).Text.PadRight(8)(1))
+            CUMA_AC_DAK(I) = (Val(CUMA_AC_SAAT_MTB(I).Text.PadRight(8)(3)) * 10) + Val(CUMA_AC_SAAT_MTB(I).Text.PadRight(8)(4))
+            CUMA_AC_SN(I) = (Val(CUMA_AC_SAAT_MTB(I).Text.PadRight(8)(6)) * 10) + Val(CUMA_AC_SAAT_MTB(I).Text.PadRight(8)(7))
 
-            CUMA_KAP_SAAT(I) = (Val(CUMA_KAP_SAAT_MTB(I).Text(0)) * 10) + Val(CUMA_KAP_SAAT_MTB(I).Text(1))
-            CUMA_KAP_DAK(I) = (Val(CUMA_KAP_SAAT_MTB(I).Text(3)) * 10) + Val(CUMA_KAP_SAAT_MTB(I).Text(4))
-            CUMA_KAP_SN(I) = (Val(CUMA_KAP_SAAT_MTB(I).Text(6)) * 10) + Val(CUMA_KAP_SAAT_MTB(I).Text(7))
+            CUMA_KAP_SAAT(I) = (Val(CUMA_KAP_SAAT_MTB(I).Text.PadRight(8)(0)) * 10) + Val(CUMA_KAP_SAAT_MTB(I).Text.PadRight(8)(1))
+            CUMA_KAP_DAK(I) = (Val(CUMA_KAP_SAAT_MTB(I).Text.PadRight(8)(3)) * 10) + Val(CUMA_KAP_SAAT_MTB(I).Text.PadRight(8)(4))
+            CUMA_KAP_SN(I) = (Val(CUMA_KAP_SAAT_MTB(I).Text.PadRight(8)(6)) * 10) + Val(CUMA_KAP_SAAT_MTB(I).Text.PadRight(8)(7))
 
             ' Each part is built from two digits, so it can't be negative and only the upper
             ' limits need checking. The first bad box ends the pass, and later rows keep their
@@ -313,13 +313,13 @@ Partial Public Class Form1
 
         For I = 1 To 24
 
-            CUMARTESI_AC_SAAT(I) = (Val(CUMARTESI_AC_SAAT_MTB(I).Text(0)) * 10) + Val(CUMARTESI_AC_SAAT_MTB(I).Text(1))
-            CUMARTESI_AC_DAK(I) = (Val(CUMARTESI_AC_SAAT_MTB(I).Text(3)) * 10) + Val(CUMARTESI_AC_SAAT_MTB(I).Text(4))
-            CUMARTESI_AC_SN(I) = (Val(CUMARTESI_AC_SAAT_MTB(I).Text(6)) * 10) + Val(CUMARTESI_AC_SAAT_MTB(I).Text(7))
+            CUMARTESI_AC_SAAT(I) = (Val(CUMARTESI_AC_SAAT_MTB(I).Text.PadRight(8)(0)) * 10) + Val(CUMARTESI_AC_SAAT_MTB(I).Text.PadRight(8)(1))
+            CUMARTESI_AC_DAK(I) = (Val(CUMARTESI_AC_SAAT_MTB(I).Text.PadRight(8)(3)) * 10) + Val(CUMARTESI_AC_SAAT_MTB(I).Text.PadRight(8)(4))
+            CUMARTESI_AC_SN(I) = (Val(CUMARTESI_AC_SAAT_MTB(I).Text.PadRight(8)(6)) * 10) + Val(CUMARTESI_AC_SAAT_MTB(I).Text.PadRight(8)(7))
 
-            CUMARTESI_KAP_SAAT(I) = (Val(CUMARTESI_KAP_SAAT_MTB(I).Text(0)) * 10) + Val(CUMARTESI_KAP_SAAT_MTB(I).Text(1))
-            CUMARTESI_KAP_DAK(I) = (Val(CUMARTESI_KAP_SAAT_MTB(I).Text(3)) * 10) + Val(CUMARTESI_KAP_SAAT_MTB(I).Text(4))
-            CUMARTESI_KAP_SN(I) = (Val(CUMARTESI_KAP_SAAT_MTB(I).Text(6)) * 10) + Val(CUMARTESI_KAP_SAAT_MTB(I).Text(7))
+            CUMARTESI_KAP_SAAT(I) = (Val(CUMARTESI_KAP_SAAT_MTB(I).Text.PadRight(8)(0)) * 10) + Val(CUMARTESI_KAP_SAAT_MTB(I).Text.PadRight(8)(1))
+            CUMARTESI_KAP_DAK(I) = (Val(CUMARTESI_KAP_SAAT_MTB(I).Text.PadRight(8)(3)) * 10) + Val(CUMARTESI_KAP_SAAT_MTB(I).Text.PadRight(8)(4))
+            CUMARTESI_KAP_SN(I) = (Val(CUMARTESI_KAP_SAAT_MTB(I).Text.PadRight(8)(6)) * 10) + Val(CUMARTESI_KAP_SAAT_MTB(I).Text.PadRight(8)(7))
 
             If (CUMARTESI_AC_SAAT(I) > 23) Or (CUMARTESI_AC_DAK(I) > 59) Or (CUMARTESI_AC_SN(I) > 59) Then
                 MessageBox.Show(" CUMARTESI listesinde " & I.ToString & ". Acılıs kutudaki Veri geçersiz! (Saat: 0-23, Dakika: 0-59, Saniye: 0-59)", "Aralık Hatası", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -392,13 +392,13 @@ Partial Public Class Form1
 
         For I = 1 To 24
 
-            PAZAR_AC_SAAT(I) = (Val(PAZAR_AC_SAAT_MTB(I).Text(0)) * 10) + Val(PAZAR_AC_SAAT_MTB(I).Text(1))
-            PAZAR_AC_DAK(I) = (Val(PAZAR_AC_SAAT_MTB(I).Text(3)) * 10) + Val(PAZAR_AC_SAAT_MTB(I).Text(4))
-            PAZAR_AC_SN(I) = (Val(PAZAR_AC_SAAT_MTB(I).Text(6)) * 10) + Val(PAZAR_AC_SAAT_MTB(I).Text(7))
+            PAZAR_AC_SAAT(I) = (Val(PAZAR_AC_SAAT_MTB(I).Text.PadRight(8)(0)) * 10) + Val(PAZAR_AC_SAAT_MTB(I).Text.PadRight(8)(1))
+            PAZAR_AC_DAK(I) = (Val(PAZAR_AC_SAAT_MTB(I).Text.PadRight(8)(3)) * 10) + Val(PAZAR_AC_SAAT_MTB(I).Text.PadRight(8)(4))
+            PAZAR_AC_SN(I) = (Val(PAZAR_AC_SAAT_MTB(I).Text.PadRight(8)(6)) * 10) + Val(PAZAR_AC_SAAT_MTB(I).Text.PadRight(8)(7))
 
-            PAZAR_KAP_SAAT(I) = (Val(PAZAR_KAP_SAAT_MTB(I).Text(0)) * 10) + Val(PAZAR_KAP_SAAT_MTB(I).Text(1))
-            PAZAR_KAP_DAK(I) = (Val(PAZAR_KAP_SAAT_MTB(I).Text(3)) * 10) + Val(PAZAR_KAP_SAAT_MTB(I).Text(4))
-            PAZAR_KAP_SN(I) = (Val(PAZAR_KAP_SAAT_MTB(I).Text(6)) * 10) + Val(PAZAR_KAP_SAAT_MTB(I).Text(7))
+            PAZAR_KAP_SAAT(I) = (Val(PAZAR_KAP_SAAT_MTB(I).Text.PadRight(8)(0)) * 10) + Val(PAZAR_KAP_SAAT_MTB(I).Text.PadRight(8)(1))
+            PAZAR_KAP_DAK(I) = (Val(PAZAR_KAP_SAAT_MTB(I).Text.PadRight(8)(3)) * 10) + Val(PAZAR_KAP_SAAT_MTB(I).Text.PadRight(8)(4))
+            PAZAR_KAP_SN(I) = (Val(PAZAR_KAP_SAAT_MTB(I).Text.PadRight(8)(6)) * 10) + Val(PAZAR_KAP_SAAT_MTB(I).Text.PadRight(8)(7))
 
             If (PAZAR_AC_SAAT(I) > 23) Or (PAZAR_AC_DAK(I) > 59) Or (PAZAR_AC_SN(I) > 59) Then
                 MessageBox.Show(" PAZAR listesinde " & I.ToString & ". Acılıs kutudaki Veri geçersiz! (Saat: 0-23, Dakika: 0-59, Saniye: 0-59)", "Aralık Hatası", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -28,6 +28,10 @@ Public Class DeviceTests
         Using device As New Device(), form = OpenForm()
             TypeDay(form, "PAZARTESI", 2, "07:30:15-08:00:00", "12:00:00-13:30:59")
             TypeDay(form, "PAZAR", 24, Week(6))
+            For Each day In GUNLER
+                ' A box whose digits were deleted sends its missing digits as 0.
+                Field(Of MaskedTextBox())(form, day & "_KAP_SAAT_MTB")(23).Text = ""
+            Next
             DeleteDayFiles()
             Assert.Equal({" YUKLEME "}, Messages(AddressOf Find(Of Button)(form, "GONDER_BUTON").PerformClick))
 
