@@ -485,36 +485,36 @@ Partial Public Class Form1
         SerialPort1.PortName = COMPORT.Text
         SerialPort1.ReadTimeout = 3000
         SerialPort1.BaudRate = 9600
-        ' Open is outside the Try. An exception from it leaves this handler and is not reported as
-        ' a connection error.
-        SerialPort1.Open()
-        Thread.Sleep(10)
-        YUKLENIYOR.Visible = True
-        YUKLENIYOR.Text = "YUKLENİYOR"
-        GONDER_BUTON.BackColor = Color.OrangeRed
-        ProgressBar1.Visible = True
-        ' Starting at 30 and adding eight steps of 30 reaches exactly 270. One more step would
-        ' pass Maximum and the ProgressBar would throw.
-        ProgressBar1.Maximum = 270
-        ProgressBar1.Value = 30
-
-        Dim sayac As Integer
-        ' Sends 16 rounds of 3 "ACK" lines, 48 in all, with at least 720 ms of sleeps, before the
-        ' input buffer is checked.
-        For sayac = 0 To 15
-            SerialPort1.Write("ACK" + Chr(10))
-            Thread.Sleep(15)
-            SerialPort1.Write("ACK" + Chr(10))
-            Thread.Sleep(15)
-            SerialPort1.Write("ACK" + Chr(10))
-            Thread.Sleep(15)
-        Next
-
-        Dim x As Integer
-        x = 0
-        Dim Tampon_Okunan_Bayt As Integer
-
+        ' Any error from here on, a port that cannot be opened included, is reported as no
+        ' connection, and the port is closed.
         Try
+            SerialPort1.Open()
+            Thread.Sleep(10)
+            YUKLENIYOR.Visible = True
+            YUKLENIYOR.Text = "YUKLENİYOR"
+            GONDER_BUTON.BackColor = Color.OrangeRed
+            ProgressBar1.Visible = True
+            ' Starting at 30 and adding eight steps of 30 reaches exactly 270. One more step would
+            ' pass Maximum and the ProgressBar would throw.
+            ProgressBar1.Maximum = 270
+            ProgressBar1.Value = 30
+
+            Dim sayac As Integer
+            ' Sends 16 rounds of 3 "ACK" lines, 48 in all, with at least 720 ms of sleeps, before the
+            ' input buffer is checked.
+            For sayac = 0 To 15
+                SerialPort1.Write("ACK" + Chr(10))
+                Thread.Sleep(15)
+                SerialPort1.Write("ACK" + Chr(10))
+                Thread.Sleep(15)
+                SerialPort1.Write("ACK" + Chr(10))
+                Thread.Sleep(15)
+            Next
+
+            Dim x As Integer
+            x = 0
+            Dim Tampon_Okunan_Bayt As Integer
+
             ' Only counts the bytes already received. Nothing is read, so the bytes stay in the
             ' buffer.
             Tampon_Okunan_Bayt = SerialPort1.BytesToRead
@@ -562,7 +562,7 @@ Partial Public Class Form1
 
                 SerialPort1.Close()
             End If
-        Catch ex As TimeoutException
+        Catch ex As Exception
             YUKLENIYOR.Visible = False
             MsgBox("Cihaz İle Baglantı Yok" & vbNewLine & vbNewLine & "TEKNIK DESTEK ICIN:" & vbNewLine & " 0555 000 00 00", MsgBoxStyle.OkOnly, "TIME OUT")
             GONDER_BUTON.BackColor = Color.DodgerBlue

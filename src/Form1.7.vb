@@ -114,27 +114,25 @@ Partial Public Class Form1
         ' turns into a message.
         SerialPort1.ReadTimeout = 2000
         SerialPort1.BaudRate = 9600
-        SerialPort1.Open()
-        Threading.Thread.Sleep(10)
-        YUKLENIYOR.Text = "OKUNUYOR"
-        YUKLENIYOR.Visible = True
-        ProgressBar1.Visible = True
-        Button2.BackColor = Color.OrangeRed
-        ' The bar starts at 30 and takes eight steps of 30, reaching exactly 270. One more step
-        ' would exceed Maximum and throw.
-        ProgressBar1.Maximum = 270
-        ProgressBar1.Value = 30
-
-        ' Writes 33 ACK frames, 10 ms apart, then waits 2 s before reading.
-        For X = 0 To 10
-            SerialPort1.Write("ACK" & Chr(15)) : Threading.Thread.Sleep(10)
-            SerialPort1.Write("ACK" & Chr(15)) : Threading.Thread.Sleep(10)
-            SerialPort1.Write("ACK" & Chr(15)) : Threading.Thread.Sleep(10)
-        Next
-        Threading.Thread.Sleep(2000)
-
         Try
+            SerialPort1.Open()
+            Threading.Thread.Sleep(10)
+            YUKLENIYOR.Text = "OKUNUYOR"
+            YUKLENIYOR.Visible = True
+            ProgressBar1.Visible = True
+            Button2.BackColor = Color.OrangeRed
+            ' The bar starts at 30 and takes eight steps of 30, reaching exactly 270. One more step
+            ' would exceed Maximum and throw.
+            ProgressBar1.Maximum = 270
+            ProgressBar1.Value = 30
 
+            ' Writes 33 ACK frames, 10 ms apart, then waits 2 s before reading.
+            For X = 0 To 10
+                SerialPort1.Write("ACK" & Chr(15)) : Threading.Thread.Sleep(10)
+                SerialPort1.Write("ACK" & Chr(15)) : Threading.Thread.Sleep(10)
+                SerialPort1.Write("ACK" & Chr(15)) : Threading.Thread.Sleep(10)
+            Next
+            Threading.Thread.Sleep(2000)
 
             ' Drops every byte received so far, so the first ReadByte takes the reply to the
             ' request below.
@@ -331,8 +329,8 @@ Partial Public Class Form1
 
             Button2.BackColor = Color.DodgerBlue
             SerialPort1.Close()
-        Catch ex As TimeoutException
-            ' Only timeouts are handled here; any other exception leaves this method.
+        Catch ex As Exception
+            ' Any error, a port that cannot be opened included, is reported the same way.
             MsgBox("Cihaz İle Baglantı Yok Zaman Asımı" & vbCrLf & vbCrLf & "TEKNIK DESTEK ICIN:" & vbCrLf & " 0555 000 00 00", , "TIME OUT")
 
             Button2.BackColor = Color.DodgerBlue

@@ -115,15 +115,20 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
-    Public Sub Send_And_Read_WithoutAPort_ReportComportError()
+    Public Sub Send_And_Read_WithoutAUsablePort_ReportAnError()
         Const HIDDEN As String = "/dev/hidden-port"
         File.Move(Device.PORT, HIDDEN)
         Try
             Using form = OpenForm()
                 Assert.Equal({"Comport Hata"}, Messages(AddressOf Find(Of Button)(form, "GONDER_BUTON").PerformClick))
                 Assert.Equal({"Comport Hata"}, Messages(AddressOf Find(Of Button)(form, "Button2").PerformClick))
+                ' The port is listed, but the device behind it is gone, so it cannot be opened.
+                Process.Start("ln", "-s /dev/pts/unplugged " & Device.PORT).WaitForExit()
+                Assert.Equal({"TIME OUT"}, Messages(AddressOf Find(Of Button)(form, "GONDER_BUTON").PerformClick))
+                Assert.Equal({"TIME OUT"}, Messages(AddressOf Find(Of Button)(form, "Button2").PerformClick))
             End Using
         Finally
+            File.Delete(Device.PORT)
             File.Move(HIDDEN, Device.PORT)
         End Try
     End Sub
