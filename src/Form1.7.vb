@@ -91,11 +91,13 @@ Partial Public Class Form1
 
         Threading.Thread.Sleep(350)
         Dim YIL As Integer
+        ' The clock is read once, so every field comes from the same moment.
+        Dim SIMDI As Date = Now
         ' The year is sent as an offset from 2000, so 2024 becomes 24. Each field goes out as one
         ' character.
-        YIL = Now.Year - 2000
+        YIL = SIMDI.Year - 2000
 
-        SerialPort1.Write("DTA" & Chr(Now.Hour) & Chr(Now.Minute) & Chr(Now.Second) & Chr(DateTime.Now.DayOfWeek) & Chr(Now.Month) & Chr(Now.Day) & Chr(YIL))
+        SerialPort1.Write("DTA" & Chr(SIMDI.Hour) & Chr(SIMDI.Minute) & Chr(SIMDI.Second) & Chr(SIMDI.DayOfWeek) & Chr(SIMDI.Month) & Chr(SIMDI.Day) & Chr(YIL))
 
     End Sub
 
