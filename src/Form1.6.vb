@@ -208,8 +208,8 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
 
-            ' With 1 to 5 ports, the last one listed is picked. With none or more than 5, the text
-            ' stays empty and the upload stops with the port error.
+            ' With one port or more, the last one listed is picked. With none, the text stays empty
+            ' and the upload stops with the port error.
             If PORTSAYISI = 1 Then
 
                 COMPORT.SelectedIndex = 0
@@ -226,9 +226,9 @@ Partial Public Class Form1
 
                 COMPORT.SelectedIndex = 3
             End If
-            If PORTSAYISI = 5 Then
+            If PORTSAYISI >= 5 Then
 
-                COMPORT.SelectedIndex = 4
+                COMPORT.SelectedIndex = PORTSAYISI - 1
             End If
 
     End Sub
