@@ -217,7 +217,7 @@ Partial Public Class Form1
 
 
                 KAPKAP_DAKDAK = New MaskedTextBox
-                ACAC_DAKDAKDAK.Name = "PAZARTESISAAT" & T.ToString
+                KAPKAP_DAKDAK.Name = "PAZARTESISAAT" & T.ToString
 
                 KAPKAP_DAKDAK.Mask = "00:00:00"
                 KAPKAP_DAKDAK.Location = New Point(textBoxX + 90, yPosition + 12)

@@ -126,7 +126,7 @@ Partial Public Class Form1
                 Dim KAÇ_SAAT As New MaskedTextBox
 
 
-                AC_SAAT.Name = "SALISAAT" & n.ToString()
+                KAÇ_SAAT.Name = "SALISAAT" & n.ToString()
                 KAÇ_SAAT.Mask = ("00:00:00")
                 ' The closing box starts 90 px right of the opening box, and the width of 82
                 ' leaves an 8 px gap. In the last column it ends at 440 + 90 + 82 = 612, inside
@@ -260,7 +260,7 @@ Partial Public Class Form1
                 Dim KAÇ_SAAT As New MaskedTextBox
 
 
-                AC_SAAT.Name = "CARSAMBASAAT" & n.ToString()
+                KAÇ_SAAT.Name = "CARSAMBASAAT" & n.ToString()
                 KAÇ_SAAT.Mask = ("00:00:00")
                 KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
                 KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
@@ -387,7 +387,7 @@ Partial Public Class Form1
                 Dim KAÇ_SAAT As New MaskedTextBox
 
 
-                AC_SAAT.Name = "PERSEMBESAAT" & n.ToString()
+                KAÇ_SAAT.Name = "PERSEMBESAAT" & n.ToString()
                 KAÇ_SAAT.Mask = ("00:00:00")
                 KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
                 KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
@@ -514,7 +514,7 @@ Partial Public Class Form1
                 Dim KAÇ_SAAT As New MaskedTextBox
 
 
-                AC_SAAT.Name = "CUMASAAT" & n.ToString()
+                KAÇ_SAAT.Name = "CUMASAAT" & n.ToString()
                 KAÇ_SAAT.Mask = ("00:00:00")
                 KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
                 KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
@@ -642,7 +642,7 @@ Partial Public Class Form1
                 Dim KAÇ_SAAT As New MaskedTextBox
 
 
-                AC_SAAT.Name = "CUMARTESISAAT" & n.ToString()
+                KAÇ_SAAT.Name = "CUMARTESISAAT" & n.ToString()
                 KAÇ_SAAT.Mask = ("00:00:00")
                 KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
                 KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)

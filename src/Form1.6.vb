@@ -120,7 +120,7 @@ Partial Public Class Form1
                 PAZAR_GROUPBOX.Controls.Add(NewMaskedText)
 
                 Dim NewMaskedText1 As New MaskedTextBox
-                NewMaskedText.Name = "PAZARSAAT" & order.ToString
+                NewMaskedText1.Name = "PAZARSAAT" & order.ToString
 
                 NewMaskedText1.Mask = "00:00:00"
                 NewMaskedText1.Location = New Point(textBoxX + 90, yPosition + 12)
