@@ -100,35 +100,35 @@ Partial Public Class Form1
 
     Private Sub PAZARTESI_GIZLE()
 
-        Dim MOR_YASMIN As Integer ' İNCE SİPER
-        For MOR_YASMIN = 1 To 24
+        Dim i As Integer ' İNCE SİPER
+        For i = 1 To 24
             ' Everything is hidden first so that lowering the count also hides rows shown earlier.
-            PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Visible = False
-            PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Visible = False
-            PAZARTESI_SIRA_LBL(MOR_YASMIN).Visible = False
+            PAZARTESI_AC_SAAT_MTB(i).Visible = False
+            PAZARTESI_KAP_SAAT_MTB(i).Visible = False
+            PAZARTESI_SIRA_LBL(i).Visible = False
         Next
 
-        For MOR_YASMIN = 1 To 3
-            PAZARTESI_AC_SAAT_LBL(MOR_YASMIN).Visible = False
-            PAZARTESI_KAP_SAAT_LBL(MOR_YASMIN).Visible = False
+        For i = 1 To 3
+            PAZARTESI_AC_SAAT_LBL(i).Visible = False
+            PAZARTESI_KAP_SAAT_LBL(i).Visible = False
         Next
 
         ' SelectedIndex is used as the number of rows to show; 0 or -1 shows none. Header label 1
         ' covers rows 1-8, label 2 rows 9-16 and label 3 rows 17-24, so index 10 shows rows 1 to
         ' 10 with headers 1 and 2.
-        For MOR_YASMIN = 1 To PAZARTESI_AC_KAPA_ADET.SelectedIndex
-            PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Visible = True
-            PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Visible = True
-            PAZARTESI_SIRA_LBL(MOR_YASMIN).Visible = True
-            If MOR_YASMIN > 0 Then
+        For i = 1 To PAZARTESI_AC_KAPA_ADET.SelectedIndex
+            PAZARTESI_AC_SAAT_MTB(i).Visible = True
+            PAZARTESI_KAP_SAAT_MTB(i).Visible = True
+            PAZARTESI_SIRA_LBL(i).Visible = True
+            If i > 0 Then
                 PAZARTESI_AC_SAAT_LBL(1).Visible = True
                 PAZARTESI_KAP_SAAT_LBL(1).Visible = True
             End If
-            If MOR_YASMIN > 8 Then
+            If i > 8 Then
                 PAZARTESI_AC_SAAT_LBL(2).Visible = True
                 PAZARTESI_KAP_SAAT_LBL(2).Visible = True
             End If
-            If MOR_YASMIN > 16 Then
+            If i > 16 Then
                 PAZARTESI_AC_SAAT_LBL(3).Visible = True
                 PAZARTESI_KAP_SAAT_LBL(3).Visible = True
             End If
@@ -139,50 +139,50 @@ Partial Public Class Form1
     Private Sub PAZARTESI_DEGISKENLERDEKI_VERILERI_MASKEDTEXTBOXA_AKTAR()
         Dim AC_SA, AC_DA, AC_SN, KA_SA, KA_DA, KA_SN As String 'KALIN SIPER
 
-        Dim MOR_YASMIN As Integer    '        İNCE SIPER
-        For MOR_YASMIN = 1 To 24
+        Dim i As Integer    '        İNCE SIPER
+        For i = 1 To 24
             ' "D2" pads to two digits (7 becomes "07"), keeping the fixed HH:MM:SS layout that the
             ' reading routine indexes into.
-            AC_SA = PAZARTESI_AC_SAAT(MOR_YASMIN).ToString("D2")
-            AC_DA = PAZARTESI_AC_DAK(MOR_YASMIN).ToString("D2")
-            AC_SN = PAZARTESI_AC_SN(MOR_YASMIN).ToString("D2")
-            KA_SA = PAZARTESI_KAP_SAAT(MOR_YASMIN).ToString("D2")
-            KA_DA = PAZARTESI_KAP_DAK(MOR_YASMIN).ToString("D2")
-            KA_SN = PAZARTESI_KAP_SN(MOR_YASMIN).ToString("D2")
+            AC_SA = PAZARTESI_AC_SAAT(i).ToString("D2")
+            AC_DA = PAZARTESI_AC_DAK(i).ToString("D2")
+            AC_SN = PAZARTESI_AC_SN(i).ToString("D2")
+            KA_SA = PAZARTESI_KAP_SAAT(i).ToString("D2")
+            KA_DA = PAZARTESI_KAP_DAK(i).ToString("D2")
+            KA_SN = PAZARTESI_KAP_SN(i).ToString("D2")
 
-            PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text = AC_SA & ":" & AC_DA & ":" & AC_SN
-            PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text = KA_SA & ":" & KA_DA & ":" & KA_SN
+            PAZARTESI_AC_SAAT_MTB(i).Text = AC_SA & ":" & AC_DA & ":" & AC_SN
+            PAZARTESI_KAP_SAAT_MTB(i).Text = KA_SA & ":" & KA_DA & ":" & KA_SN
         Next    'İNCE SIPER
 
     End Sub
 
     Private Sub PAZARTESI_MASKEDTEXTBOXTAKI_VERILERI_DEGISKENLERE_AKTAR()
         ' 1-24 ARASINDAKI SAAT,DAKIKA ve SANİYE DEGERINE SOKUYOUZ
-        Dim MOR_YASMIN As Integer
-        For MOR_YASMIN = 1 To 24
+        Dim i As Integer
+        For i = 1 To 24
 
 
             ' Each part is read from fixed character positions of the HH:MM:SS text, padded to eight
             ' characters; "07:30:05" gives hour 7, minute 30, second 5. Val turns a non-digit or
             ' missing character into 0.
-            PAZARTESI_AC_SAAT(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(0)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(1))
-            PAZARTESI_AC_DAK(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(3)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(4))
-            PAZARTESI_AC_SN(MOR_YASMIN) = Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(6)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(7))
+            PAZARTESI_AC_SAAT(i) = Val(PAZARTESI_AC_SAAT_MTB(i).Text.PadRight(8)(0)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(i).Text.PadRight(8)(1))
+            PAZARTESI_AC_DAK(i) = Val(PAZARTESI_AC_SAAT_MTB(i).Text.PadRight(8)(3)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(i).Text.PadRight(8)(4))
+            PAZARTESI_AC_SN(i) = Val(PAZARTESI_AC_SAAT_MTB(i).Text.PadRight(8)(6)) * 10 + Val(PAZARTESI_AC_SAAT_MTB(i).Text.PadRight(8)(7))
 
-            PAZARTESI_KAP_SAAT(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(0)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(1))
-            PAZARTESI_KAP_DAK(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(3)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(4))
-            PAZARTESI_KAP_SN(MOR_YASMIN) = Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(6)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(MOR_YASMIN).Text.PadRight(8)(7))
+            PAZARTESI_KAP_SAAT(i) = Val(PAZARTESI_KAP_SAAT_MTB(i).Text.PadRight(8)(0)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(i).Text.PadRight(8)(1))
+            PAZARTESI_KAP_DAK(i) = Val(PAZARTESI_KAP_SAAT_MTB(i).Text.PadRight(8)(3)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(i).Text.PadRight(8)(4))
+            PAZARTESI_KAP_SN(i) = Val(PAZARTESI_KAP_SAAT_MTB(i).Text.PadRight(8)(6)) * 10 + Val(PAZARTESI_KAP_SAAT_MTB(i).Text.PadRight(8)(7))
 
             ' ARALIK HATALARI
-            If PAZARTESI_AC_SAAT(MOR_YASMIN) > 23 Or PAZARTESI_AC_DAK(MOR_YASMIN) > 59 Or PAZARTESI_AC_SN(MOR_YASMIN) > 59 Then
-                MessageBox.Show(" PAZARTESI listesinde " & MOR_YASMIN.ToString & ". Açılış kutudaki Veri geçersiz! (Saat: 0-23, Dakika: 0-59, Saniye: 0-59)", "Aralık Hatası", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            If PAZARTESI_AC_SAAT(i) > 23 Or PAZARTESI_AC_DAK(i) > 59 Or PAZARTESI_AC_SN(i) > 59 Then
+                MessageBox.Show(" PAZARTESI listesinde " & i.ToString & ". Açılış kutudaki Veri geçersiz! (Saat: 0-23, Dakika: 0-59, Saniye: 0-59)", "Aralık Hatası", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ' This routine only sets HATA and never clears it, so a clean pass leaves whatever
                 ' value HATA already had.
                 HATA = 1
                 Exit For
             End If
-            If PAZARTESI_KAP_SAAT(MOR_YASMIN) > 23 Or PAZARTESI_KAP_DAK(MOR_YASMIN) > 59 Or PAZARTESI_KAP_SN(MOR_YASMIN) > 59 Then
-                MessageBox.Show(" PAZARTESI listesinde " & MOR_YASMIN.ToString & ". Kapanış kutudaki Veri geçersiz! (Saat: 0-23, Dakika: 0-59, Saniye: 0-59)", "Aralık Hatası", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            If PAZARTESI_KAP_SAAT(i) > 23 Or PAZARTESI_KAP_DAK(i) > 59 Or PAZARTESI_KAP_SN(i) > 59 Then
+                MessageBox.Show(" PAZARTESI listesinde " & i.ToString & ". Kapanış kutudaki Veri geçersiz! (Saat: 0-23, Dakika: 0-59, Saniye: 0-59)", "Aralık Hatası", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 HATA = 1
                 Exit For
             End If

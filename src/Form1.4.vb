@@ -128,38 +128,36 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub PAZARTESI_DIZ()
 
-        Dim PAZARTESI_GROUPBOX As New GroupBox
+        Dim gp As New GroupBox
 
-        PAZARTESI_GROUPBOX.Text = "PAZARTESI"
-        PAZARTESI_GROUPBOX.Location = New Point(8, 20)
-        PAZARTESI_GROUPBOX.Size = New Size(630, 290)
+        gp.Text = "PAZARTESI"
+        gp.Location = New Point(8, 20)
+        gp.Size = New Size(630, 290)
 
-        ' The local group box shadows the field of the same name, and this assignment is what
-        ' makes it reachable from the rest of the form.
-        Me.PAZARTESI_GROUPBOX = PAZARTESI_GROUPBOX
-        Me.Controls.Add(PAZARTESI_GROUPBOX)
+        PAZARTESI_GROUPBOX = gp
+        Me.Controls.Add(gp)
 
         Dim I, J, Y As Integer
-        Dim ptxtAC_SAAT As System.Windows.Forms.Label
-        Dim ptxtKAPANIS As System.Windows.Forms.Label
-        Dim ATVP_SIRA_NUMARASI As System.Windows.Forms.Label
-        Dim ACAC_DAKDAKDAK As System.Windows.Forms.MaskedTextBox
-        Dim KAPKAP_DAKDAK As System.Windows.Forms.MaskedTextBox
+        Dim lblACILIS As System.Windows.Forms.Label
+        Dim lblKAPANIS As System.Windows.Forms.Label
+        Dim SIRA_NUMARASI As System.Windows.Forms.Label
+        Dim AC_SAAT As System.Windows.Forms.MaskedTextBox
+        Dim KAP_SAAT As System.Windows.Forms.MaskedTextBox
 
         I = 0 : J = 45 : Y = 20
 
         For I = 1 To 3 Step 1
 
-            ptxtAC_SAAT = New Label
-            ptxtAC_SAAT.Text = "AÇILIŞ"
-            ptxtAC_SAAT.Name = "PT_SAAT" & I.ToString
-            ptxtAC_SAAT.Location = New Point(J, Y)
-            ptxtAC_SAAT.AutoSize = True
-            ptxtAC_SAAT.ForeColor = Color.Black
+            lblACILIS = New Label
+            lblACILIS.Text = "AÇILIŞ"
+            lblACILIS.Name = "PT_SAAT" & I.ToString
+            lblACILIS.Location = New Point(J, Y)
+            lblACILIS.AutoSize = True
+            lblACILIS.ForeColor = Color.Black
 
             ' There is one header per column, stored at indexes 1 to 3.
-            PAZARTESI_AC_SAAT_LBL(I) = ptxtAC_SAAT
-            PAZARTESI_GROUPBOX.Controls.Add(ptxtAC_SAAT)
+            PAZARTESI_AC_SAAT_LBL(I) = lblACILIS
+            PAZARTESI_GROUPBOX.Controls.Add(lblACILIS)
 
             ' J is an Integer, so each step is rounded, and the opening headers land at 45, 252
             ' and 459.
@@ -169,15 +167,15 @@ Partial Public Class Form1
         J = 130
         For I = 1 To 3 Step 1
 
-            ptxtKAPANIS = New Label
-            ptxtKAPANIS.Text = "KAPANIŞ"
-            ptxtKAPANIS.Name = "PT_ANONS" & I.ToString
-            ptxtKAPANIS.Location = New Point(J, Y)
-            ptxtKAPANIS.AutoSize = True
-            ptxtKAPANIS.ForeColor = Color.Black
+            lblKAPANIS = New Label
+            lblKAPANIS.Text = "KAPANIŞ"
+            lblKAPANIS.Name = "PT_ANONS" & I.ToString
+            lblKAPANIS.Location = New Point(J, Y)
+            lblKAPANIS.AutoSize = True
+            lblKAPANIS.ForeColor = Color.Black
 
-            PAZARTESI_KAP_SAAT_LBL(I) = ptxtKAPANIS
-            PAZARTESI_GROUPBOX.Controls.Add(ptxtKAPANIS)
+            PAZARTESI_KAP_SAAT_LBL(I) = lblKAPANIS
+            PAZARTESI_GROUPBOX.Controls.Add(lblKAPANIS)
 
             ' Rounded the same way, the closing headers land at 130, 333 and 536.
             J = J + 203.33333333333334
@@ -189,47 +187,47 @@ Partial Public Class Form1
             ' starting at 1 gives rows 1-8, 9-16 and 17-24.
             For T = k To k + 7
 
-                ATVP_SIRA_NUMARASI = New Label
+                SIRA_NUMARASI = New Label
                 ' Row numbers below 10 get a leading zero, e.g. "07".
-                If T < 10 Then ATVP_SIRA_NUMARASI.Text = "0" & (T.ToString) Else ATVP_SIRA_NUMARASI.Text = (T.ToString)
-                ATVP_SIRA_NUMARASI.Name = "PAZARTESILABEL" & T.ToString
-                If T < 10 Then ATVP_SIRA_NUMARASI.Location = New Point(labelX - 2, yPosition + 20)
-                If T >= 10 Then ATVP_SIRA_NUMARASI.Location = New Point(labelX - 2, yPosition + 20)
-                ATVP_SIRA_NUMARASI.AutoSize = True
-                ATVP_SIRA_NUMARASI.ForeColor = Color.Brown
-                PAZARTESI_SIRA_LBL(T) = ATVP_SIRA_NUMARASI
-                PAZARTESI_GROUPBOX.Controls.Add(ATVP_SIRA_NUMARASI)
+                If T < 10 Then SIRA_NUMARASI.Text = "0" & (T.ToString) Else SIRA_NUMARASI.Text = (T.ToString)
+                SIRA_NUMARASI.Name = "PAZARTESILABEL" & T.ToString
+                If T < 10 Then SIRA_NUMARASI.Location = New Point(labelX - 2, yPosition + 20)
+                If T >= 10 Then SIRA_NUMARASI.Location = New Point(labelX - 2, yPosition + 20)
+                SIRA_NUMARASI.AutoSize = True
+                SIRA_NUMARASI.ForeColor = Color.Brown
+                PAZARTESI_SIRA_LBL(T) = SIRA_NUMARASI
+                PAZARTESI_GROUPBOX.Controls.Add(SIRA_NUMARASI)
 
-                ACAC_DAKDAKDAK = New MaskedTextBox
-                ACAC_DAKDAKDAK.Name = "AC_SAAT" & T.ToString
+                AC_SAAT = New MaskedTextBox
+                AC_SAAT.Name = "AC_SAAT" & T.ToString
 
-                ACAC_DAKDAKDAK.Mask = "00:00:00"
-                ACAC_DAKDAKDAK.Location = New Point(textBoxX, yPosition + 12)
-                ACAC_DAKDAKDAK.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                ACAC_DAKDAKDAK.BackColor = Color.Wheat
-                ACAC_DAKDAKDAK.ForeColor = Color.Navy
-                ACAC_DAKDAKDAK.TextAlign = HorizontalAlignment.Center
-                ACAC_DAKDAKDAK.Width = 82
-                ACAC_DAKDAKDAK.Height = 23
+                AC_SAAT.Mask = "00:00:00"
+                AC_SAAT.Location = New Point(textBoxX, yPosition + 12)
+                AC_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                AC_SAAT.BackColor = Color.Wheat
+                AC_SAAT.ForeColor = Color.Navy
+                AC_SAAT.TextAlign = HorizontalAlignment.Center
+                AC_SAAT.Width = 82
+                AC_SAAT.Height = 23
 
-                PAZARTESI_AC_SAAT_MTB(T) = ACAC_DAKDAKDAK
-                PAZARTESI_GROUPBOX.Controls.Add(ACAC_DAKDAKDAK)
+                PAZARTESI_AC_SAAT_MTB(T) = AC_SAAT
+                PAZARTESI_GROUPBOX.Controls.Add(AC_SAAT)
 
 
-                KAPKAP_DAKDAK = New MaskedTextBox
-                KAPKAP_DAKDAK.Name = "PAZARTESISAAT" & T.ToString
+                KAP_SAAT = New MaskedTextBox
+                KAP_SAAT.Name = "PAZARTESISAAT" & T.ToString
 
-                KAPKAP_DAKDAK.Mask = "00:00:00"
-                KAPKAP_DAKDAK.Location = New Point(textBoxX + 90, yPosition + 12)
-                KAPKAP_DAKDAK.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                KAPKAP_DAKDAK.BackColor = Color.Violet
-                KAPKAP_DAKDAK.ForeColor = Color.Black
-                KAPKAP_DAKDAK.TextAlign = HorizontalAlignment.Center
-                KAPKAP_DAKDAK.Width = 82
-                KAPKAP_DAKDAK.Height = 23
+                KAP_SAAT.Mask = "00:00:00"
+                KAP_SAAT.Location = New Point(textBoxX + 90, yPosition + 12)
+                KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                KAP_SAAT.BackColor = Color.Violet
+                KAP_SAAT.ForeColor = Color.Black
+                KAP_SAAT.TextAlign = HorizontalAlignment.Center
+                KAP_SAAT.Width = 82
+                KAP_SAAT.Height = 23
 
-                PAZARTESI_KAP_SAAT_MTB(T) = KAPKAP_DAKDAK
-                PAZARTESI_GROUPBOX.Controls.Add(KAPKAP_DAKDAK)
+                PAZARTESI_KAP_SAAT_MTB(T) = KAP_SAAT
+                PAZARTESI_GROUPBOX.Controls.Add(KAP_SAAT)
 
 
                 ' Each row sits spacing + 4 pixels below the last, and its number label is 8

@@ -39,16 +39,16 @@ Partial Public Class Form1
         ' 206.67 = 251.67 → 252, then 458.67 → 459. The opening boxes below them start at 30, 235
         ' and 440.
         For i = 1 To 3
-            Dim lblSAAT As New Label
-            lblSAAT.Text = ("AÇILIŞ")
-            lblSAAT.Name = ("SL_SAAT" + i.ToString())
+            Dim lblACILIS As New Label
+            lblACILIS.Text = ("AÇILIŞ")
+            lblACILIS.Name = ("SL_SAAT" + i.ToString())
 
-            lblSAAT.Location = New Point(lblX, lblY)
-            lblSAAT.AutoSize = True
-            lblSAAT.ForeColor = Color.Black
+            lblACILIS.Location = New Point(lblX, lblY)
+            lblACILIS.AutoSize = True
+            lblACILIS.ForeColor = Color.Black
 
-            SALI_AC_SAAT_LBL(i) = lblSAAT
-            SALI_GROUPBOX.Controls.Add(lblSAAT)
+            SALI_AC_SAAT_LBL(i) = lblACILIS
+            SALI_GROUPBOX.Controls.Add(lblACILIS)
             lblX += 206.66666666666666
         Next
 
@@ -57,15 +57,15 @@ Partial Public Class Form1
         ' 325 and 530.
         lblX = 130
         For i = 1 To 3
-            Dim lblANONS As New Label
-            lblANONS.Text = ("KAPANIŞ")
-            lblANONS.Name = ("SL_ANONS" + i.ToString())
-            lblANONS.Location = New Point(lblX, lblY)
-            lblANONS.AutoSize = True
-            lblANONS.ForeColor = Color.Black
+            Dim lblKAPANIS As New Label
+            lblKAPANIS.Text = ("KAPANIŞ")
+            lblKAPANIS.Name = ("SL_ANONS" + i.ToString())
+            lblKAPANIS.Location = New Point(lblX, lblY)
+            lblKAPANIS.AutoSize = True
+            lblKAPANIS.ForeColor = Color.Black
 
-            SALI_KAP_SAAT_LBL(i) = lblANONS
-            SALI_GROUPBOX.Controls.Add(lblANONS)
+            SALI_KAP_SAAT_LBL(i) = lblKAPANIS
+            SALI_GROUPBOX.Controls.Add(lblKAPANIS)
             lblX += 203.33333333333334
         Next
 
@@ -123,24 +123,24 @@ Partial Public Class Form1
                 SALI_AC_SAAT_MTB(n) = AC_SAAT
                 SALI_GROUPBOX.Controls.Add(AC_SAAT)
 
-                Dim KAÇ_SAAT As New MaskedTextBox
+                Dim KAP_SAAT As New MaskedTextBox
 
 
-                KAÇ_SAAT.Name = "SALISAAT" & n.ToString()
-                KAÇ_SAAT.Mask = ("00:00:00")
+                KAP_SAAT.Name = "SALISAAT" & n.ToString()
+                KAP_SAAT.Mask = ("00:00:00")
                 ' The closing box starts 90 px right of the opening box, and the width of 82
                 ' leaves an 8 px gap. In the last column it ends at 440 + 90 + 82 = 612, inside
                 ' the 620 px wide panel.
-                KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
-                KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                KAÇ_SAAT.BackColor = Color.Violet
-                KAÇ_SAAT.ForeColor = Color.Black
-                KAÇ_SAAT.TextAlign = HorizontalAlignment.Center
-                KAÇ_SAAT.Width = (82)
-                KAÇ_SAAT.Height = (23)
+                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                KAP_SAAT.BackColor = Color.Violet
+                KAP_SAAT.ForeColor = Color.Black
+                KAP_SAAT.TextAlign = HorizontalAlignment.Center
+                KAP_SAAT.Width = (82)
+                KAP_SAAT.Height = (23)
 
-                SALI_KAP_SAAT_MTB(n) = KAÇ_SAAT
-                SALI_GROUPBOX.Controls.Add(KAÇ_SAAT)
+                SALI_KAP_SAAT_MTB(n) = KAP_SAAT
+                SALI_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Rows are 29 px apart: 30, 59, … up to 30 + 7 × 29 = 233. The last row's boxes
                 ' span 245 to 268, inside the 290 px high panel.
@@ -182,31 +182,31 @@ Partial Public Class Form1
 
 
         For i = 1 To 3
-            Dim lblSAAT As New Label
-            lblSAAT.Text = ("AÇILIŞ")
-            lblSAAT.Name = ("CRS_SAAT" + i.ToString())
+            Dim lblACILIS As New Label
+            lblACILIS.Text = ("AÇILIŞ")
+            lblACILIS.Name = ("CRS_SAAT" + i.ToString())
 
-            lblSAAT.Location = New Point(lblX, lblY)
-            lblSAAT.AutoSize = True
-            lblSAAT.ForeColor = Color.Black
+            lblACILIS.Location = New Point(lblX, lblY)
+            lblACILIS.AutoSize = True
+            lblACILIS.ForeColor = Color.Black
 
-            CARSAMBA_AC_SAAT_LBL(i) = lblSAAT
-            CARSAMBA_GROUPBOX.Controls.Add(lblSAAT)
+            CARSAMBA_AC_SAAT_LBL(i) = lblACILIS
+            CARSAMBA_GROUPBOX.Controls.Add(lblACILIS)
             lblX += 206.66666666666666
         Next
 
 
         lblX = 130
         For i = 1 To 3
-            Dim lblANONS As New Label
-            lblANONS.Text = ("KAPANIŞ")
-            lblANONS.Name = ("CRS_ANONS" + i.ToString())
-            lblANONS.Location = New Point(lblX, lblY)
-            lblANONS.AutoSize = True
-            lblANONS.ForeColor = Color.Black
+            Dim lblKAPANIS As New Label
+            lblKAPANIS.Text = ("KAPANIŞ")
+            lblKAPANIS.Name = ("CRS_ANONS" + i.ToString())
+            lblKAPANIS.Location = New Point(lblX, lblY)
+            lblKAPANIS.AutoSize = True
+            lblKAPANIS.ForeColor = Color.Black
 
-            CARSAMBA_KAP_SAAT_LBL(i) = lblANONS
-            CARSAMBA_GROUPBOX.Controls.Add(lblANONS)
+            CARSAMBA_KAP_SAAT_LBL(i) = lblKAPANIS
+            CARSAMBA_GROUPBOX.Controls.Add(lblKAPANIS)
             lblX += 203.33333333333334
         Next
 
@@ -257,21 +257,21 @@ Partial Public Class Form1
                 CARSAMBA_AC_SAAT_MTB(n) = AC_SAAT
                 CARSAMBA_GROUPBOX.Controls.Add(AC_SAAT)
 
-                Dim KAÇ_SAAT As New MaskedTextBox
+                Dim KAP_SAAT As New MaskedTextBox
 
 
-                KAÇ_SAAT.Name = "CARSAMBASAAT" & n.ToString()
-                KAÇ_SAAT.Mask = ("00:00:00")
-                KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
-                KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                KAÇ_SAAT.BackColor = Color.Violet
-                KAÇ_SAAT.ForeColor = Color.Black
-                KAÇ_SAAT.TextAlign = HorizontalAlignment.Center
-                KAÇ_SAAT.Width = (82)
-                KAÇ_SAAT.Height = (23)
+                KAP_SAAT.Name = "CARSAMBASAAT" & n.ToString()
+                KAP_SAAT.Mask = ("00:00:00")
+                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                KAP_SAAT.BackColor = Color.Violet
+                KAP_SAAT.ForeColor = Color.Black
+                KAP_SAAT.TextAlign = HorizontalAlignment.Center
+                KAP_SAAT.Width = (82)
+                KAP_SAAT.Height = (23)
 
-                CARSAMBA_KAP_SAAT_MTB(n) = KAÇ_SAAT
-                CARSAMBA_GROUPBOX.Controls.Add(KAÇ_SAAT)
+                CARSAMBA_KAP_SAAT_MTB(n) = KAP_SAAT
+                CARSAMBA_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Uses the same 29 px row pitch as SALI_DIZ, so all eight rows fit in the 290 px
                 ' panel.
@@ -309,31 +309,31 @@ Partial Public Class Form1
 
 
         For i = 1 To 3
-            Dim lblSAAT As New Label
-            lblSAAT.Text = ("AÇILIŞ")
-            lblSAAT.Name = ("PRS_SAAT" + i.ToString())
+            Dim lblACILIS As New Label
+            lblACILIS.Text = ("AÇILIŞ")
+            lblACILIS.Name = ("PRS_SAAT" + i.ToString())
 
-            lblSAAT.Location = New Point(lblX, lblY)
-            lblSAAT.AutoSize = True
-            lblSAAT.ForeColor = Color.Black
+            lblACILIS.Location = New Point(lblX, lblY)
+            lblACILIS.AutoSize = True
+            lblACILIS.ForeColor = Color.Black
 
-            PERSEMBE_AC_SAAT_LBL(i) = lblSAAT
-            PERSEMBE_GROUPBOX.Controls.Add(lblSAAT)
+            PERSEMBE_AC_SAAT_LBL(i) = lblACILIS
+            PERSEMBE_GROUPBOX.Controls.Add(lblACILIS)
             lblX += 206.66666666666666
         Next
 
 
         lblX = 130
         For i = 1 To 3
-            Dim lblANONS As New Label
-            lblANONS.Text = ("KAPANIŞ")
-            lblANONS.Name = ("PRS_ANONS" + i.ToString())
-            lblANONS.Location = New Point(lblX, lblY)
-            lblANONS.AutoSize = True
-            lblANONS.ForeColor = Color.Black
+            Dim lblKAPANIS As New Label
+            lblKAPANIS.Text = ("KAPANIŞ")
+            lblKAPANIS.Name = ("PRS_ANONS" + i.ToString())
+            lblKAPANIS.Location = New Point(lblX, lblY)
+            lblKAPANIS.AutoSize = True
+            lblKAPANIS.ForeColor = Color.Black
 
-            PERSEMBE_KAP_SAAT_LBL(i) = lblANONS
-            PERSEMBE_GROUPBOX.Controls.Add(lblANONS)
+            PERSEMBE_KAP_SAAT_LBL(i) = lblKAPANIS
+            PERSEMBE_GROUPBOX.Controls.Add(lblKAPANIS)
             lblX += 203.33333333333334
         Next
 
@@ -384,21 +384,21 @@ Partial Public Class Form1
                 PERSEMBE_AC_SAAT_MTB(n) = AC_SAAT
                 PERSEMBE_GROUPBOX.Controls.Add(AC_SAAT)
 
-                Dim KAÇ_SAAT As New MaskedTextBox
+                Dim KAP_SAAT As New MaskedTextBox
 
 
-                KAÇ_SAAT.Name = "PERSEMBESAAT" & n.ToString()
-                KAÇ_SAAT.Mask = ("00:00:00")
-                KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
-                KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                KAÇ_SAAT.BackColor = Color.Violet
-                KAÇ_SAAT.ForeColor = Color.Black
-                KAÇ_SAAT.TextAlign = HorizontalAlignment.Center
-                KAÇ_SAAT.Width = (82)
-                KAÇ_SAAT.Height = (23)
+                KAP_SAAT.Name = "PERSEMBESAAT" & n.ToString()
+                KAP_SAAT.Mask = ("00:00:00")
+                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                KAP_SAAT.BackColor = Color.Violet
+                KAP_SAAT.ForeColor = Color.Black
+                KAP_SAAT.TextAlign = HorizontalAlignment.Center
+                KAP_SAAT.Width = (82)
+                KAP_SAAT.Height = (23)
 
-                PERSEMBE_KAP_SAAT_MTB(n) = KAÇ_SAAT
-                PERSEMBE_GROUPBOX.Controls.Add(KAÇ_SAAT)
+                PERSEMBE_KAP_SAAT_MTB(n) = KAP_SAAT
+                PERSEMBE_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Uses the same 29 px row pitch as SALI_DIZ, so all eight rows fit in the 290 px
                 ' panel.
@@ -436,31 +436,31 @@ Partial Public Class Form1
 
 
         For i = 1 To 3
-            Dim lblSAAT As New Label
-            lblSAAT.Text = ("AÇILIŞ")
-            lblSAAT.Name = ("C_SAAT" + i.ToString())
+            Dim lblACILIS As New Label
+            lblACILIS.Text = ("AÇILIŞ")
+            lblACILIS.Name = ("C_SAAT" + i.ToString())
 
-            lblSAAT.Location = New Point(lblX, lblY)
-            lblSAAT.AutoSize = True
-            lblSAAT.ForeColor = Color.Black
+            lblACILIS.Location = New Point(lblX, lblY)
+            lblACILIS.AutoSize = True
+            lblACILIS.ForeColor = Color.Black
 
-            CUMA_AC_SAAT_LBL(i) = lblSAAT
-            CUMA_GROUPBOX.Controls.Add(lblSAAT)
+            CUMA_AC_SAAT_LBL(i) = lblACILIS
+            CUMA_GROUPBOX.Controls.Add(lblACILIS)
             lblX += 206.66666666666666
         Next
 
 
         lblX = 130
         For i = 1 To 3
-            Dim lblANONS As New Label
-            lblANONS.Text = ("KAPANIŞ")
-            lblANONS.Name = ("C_ANONS" + i.ToString())
-            lblANONS.Location = New Point(lblX, lblY)
-            lblANONS.AutoSize = True
-            lblANONS.ForeColor = Color.Black
+            Dim lblKAPANIS As New Label
+            lblKAPANIS.Text = ("KAPANIŞ")
+            lblKAPANIS.Name = ("C_ANONS" + i.ToString())
+            lblKAPANIS.Location = New Point(lblX, lblY)
+            lblKAPANIS.AutoSize = True
+            lblKAPANIS.ForeColor = Color.Black
 
-            CUMA_KAP_SAAT_LBL(i) = lblANONS
-            CUMA_GROUPBOX.Controls.Add(lblANONS)
+            CUMA_KAP_SAAT_LBL(i) = lblKAPANIS
+            CUMA_GROUPBOX.Controls.Add(lblKAPANIS)
             lblX += 203.33333333333334
         Next
 
@@ -511,21 +511,21 @@ Partial Public Class Form1
                 CUMA_AC_SAAT_MTB(n) = AC_SAAT
                 CUMA_GROUPBOX.Controls.Add(AC_SAAT)
 
-                Dim KAÇ_SAAT As New MaskedTextBox
+                Dim KAP_SAAT As New MaskedTextBox
 
 
-                KAÇ_SAAT.Name = "CUMASAAT" & n.ToString()
-                KAÇ_SAAT.Mask = ("00:00:00")
-                KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
-                KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                KAÇ_SAAT.BackColor = Color.Violet
-                KAÇ_SAAT.ForeColor = Color.Black
-                KAÇ_SAAT.TextAlign = HorizontalAlignment.Center
-                KAÇ_SAAT.Width = (82)
-                KAÇ_SAAT.Height = (23)
+                KAP_SAAT.Name = "CUMASAAT" & n.ToString()
+                KAP_SAAT.Mask = ("00:00:00")
+                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                KAP_SAAT.BackColor = Color.Violet
+                KAP_SAAT.ForeColor = Color.Black
+                KAP_SAAT.TextAlign = HorizontalAlignment.Center
+                KAP_SAAT.Width = (82)
+                KAP_SAAT.Height = (23)
 
-                CUMA_KAP_SAAT_MTB(n) = KAÇ_SAAT
-                CUMA_GROUPBOX.Controls.Add(KAÇ_SAAT)
+                CUMA_KAP_SAAT_MTB(n) = KAP_SAAT
+                CUMA_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Uses the same 29 px row pitch as SALI_DIZ, so all eight rows fit in the 290 px
                 ' panel.
@@ -564,31 +564,31 @@ Partial Public Class Form1
 
 
         For i = 1 To 3
-            Dim lblSAAT As New Label
-            lblSAAT.Text = ("AÇILIŞ")
-            lblSAAT.Name = ("CT_SAAT" + i.ToString())
+            Dim lblACILIS As New Label
+            lblACILIS.Text = ("AÇILIŞ")
+            lblACILIS.Name = ("CT_SAAT" + i.ToString())
 
-            lblSAAT.Location = New Point(lblX, lblY)
-            lblSAAT.AutoSize = True
-            lblSAAT.ForeColor = Color.Black
+            lblACILIS.Location = New Point(lblX, lblY)
+            lblACILIS.AutoSize = True
+            lblACILIS.ForeColor = Color.Black
 
-            CUMARTESI_AC_SAAT_LBL(i) = lblSAAT
-            CUMARTESI_GROUPBOX.Controls.Add(lblSAAT)
+            CUMARTESI_AC_SAAT_LBL(i) = lblACILIS
+            CUMARTESI_GROUPBOX.Controls.Add(lblACILIS)
             lblX += 206.66666666666666
         Next
 
 
         lblX = 130
         For i = 1 To 3
-            Dim lblANONS As New Label
-            lblANONS.Text = ("KAPANIŞ")
-            lblANONS.Name = ("CT_ANONS" + i.ToString())
-            lblANONS.Location = New Point(lblX, lblY)
-            lblANONS.AutoSize = True
-            lblANONS.ForeColor = Color.Black
+            Dim lblKAPANIS As New Label
+            lblKAPANIS.Text = ("KAPANIŞ")
+            lblKAPANIS.Name = ("CT_ANONS" + i.ToString())
+            lblKAPANIS.Location = New Point(lblX, lblY)
+            lblKAPANIS.AutoSize = True
+            lblKAPANIS.ForeColor = Color.Black
 
-            CUMARTESI_KAP_SAAT_LBL(i) = lblANONS
-            CUMARTESI_GROUPBOX.Controls.Add(lblANONS)
+            CUMARTESI_KAP_SAAT_LBL(i) = lblKAPANIS
+            CUMARTESI_GROUPBOX.Controls.Add(lblKAPANIS)
             lblX += 203.33333333333334
         Next
 
@@ -639,21 +639,21 @@ Partial Public Class Form1
                 CUMARTESI_AC_SAAT_MTB(n) = AC_SAAT
                 CUMARTESI_GROUPBOX.Controls.Add(AC_SAAT)
 
-                Dim KAÇ_SAAT As New MaskedTextBox
+                Dim KAP_SAAT As New MaskedTextBox
 
 
-                KAÇ_SAAT.Name = "CUMARTESISAAT" & n.ToString()
-                KAÇ_SAAT.Mask = ("00:00:00")
-                KAÇ_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
-                KAÇ_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                KAÇ_SAAT.BackColor = Color.Violet
-                KAÇ_SAAT.ForeColor = Color.Black
-                KAÇ_SAAT.TextAlign = HorizontalAlignment.Center
-                KAÇ_SAAT.Width = (82)
-                KAÇ_SAAT.Height = (23)
+                KAP_SAAT.Name = "CUMARTESISAAT" & n.ToString()
+                KAP_SAAT.Mask = ("00:00:00")
+                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                KAP_SAAT.BackColor = Color.Violet
+                KAP_SAAT.ForeColor = Color.Black
+                KAP_SAAT.TextAlign = HorizontalAlignment.Center
+                KAP_SAAT.Width = (82)
+                KAP_SAAT.Height = (23)
 
-                CUMARTESI_KAP_SAAT_MTB(n) = KAÇ_SAAT
-                CUMARTESI_GROUPBOX.Controls.Add(KAÇ_SAAT)
+                CUMARTESI_KAP_SAAT_MTB(n) = KAP_SAAT
+                CUMARTESI_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Uses the same 29 px row pitch as SALI_DIZ, so all eight rows fit in the 290 px
                 ' panel.

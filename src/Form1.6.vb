@@ -22,9 +22,9 @@ Partial Public Class Form1
         '' 1.PART
         '' 3 Adet ACILIS BASLAGI LABEL YAP
 
-        Dim copyACILIS As Label
-        Dim xAC As Integer = 0
-        Dim xKAPANIS As Integer = 45
+        Dim lblACILIS As Label
+        Dim i As Integer = 0
+        Dim X_Baslik As Integer = 45
         Dim Y_Baslik As Integer = 20
         ' These are class fields, so they are reset here before the loops below advance them.
         spacing = 25
@@ -35,19 +35,19 @@ Partial Public Class Form1
         textBoxX = 30
         yPosition = 30
 
-        For xAC = 1 To 3
-            copyACILIS = New Label()
-            copyACILIS.Text = "AÇILIŞ"
-            copyACILIS.Name = "PZ_SAAT" & xAC.ToString
-            copyACILIS.Location = New Point(xKAPANIS, Y_Baslik)
+        For i = 1 To 3
+            lblACILIS = New Label()
+            lblACILIS.Text = "AÇILIŞ"
+            lblACILIS.Name = "PZ_SAAT" & i.ToString
+            lblACILIS.Location = New Point(X_Baslik, Y_Baslik)
 
-            copyACILIS.AutoSize = True
-            copyACILIS.ForeColor = Color.Black
-            PAZAR_AC_SAAT_LBL(xAC) = copyACILIS
-            PAZAR_GROUPBOX.Controls.Add(copyACILIS)
-            ' xKAPANIS is an Integer, so each sum is rounded: 45 + 206.67 gives 252, then 458.67
+            lblACILIS.AutoSize = True
+            lblACILIS.ForeColor = Color.Black
+            PAZAR_AC_SAAT_LBL(i) = lblACILIS
+            PAZAR_GROUPBOX.Controls.Add(lblACILIS)
+            ' X_Baslik is an Integer, so each sum is rounded: 45 + 206.67 gives 252, then 458.67
             ' gives 459.
-            xKAPANIS += 205 + 1.66666666666667
+            X_Baslik += 205 + 1.66666666666667
 
         Next
 
@@ -55,83 +55,83 @@ Partial Public Class Form1
         'Second Part KAPANIS TEXT LABEL
 
 
-        xKAPANIS = 130
-        For xAC = 1 To 3
-            Dim copyKAPANIS As Label
-            copyKAPANIS = New Label()
-            copyKAPANIS.Text = "KAPANIŞ"
-            copyKAPANIS.Name = "PZ_ANONS" & xAC.ToString
-            copyKAPANIS.Location = New Point(xKAPANIS, Y_Baslik)
-            copyKAPANIS.AutoSize = True
-            copyKAPANIS.ForeColor = Color.Black
-            PAZAR_KAP_SAAT_LBL(xAC) = copyKAPANIS
-            PAZAR_GROUPBOX.Controls.Add(copyKAPANIS)
+        X_Baslik = 130
+        For i = 1 To 3
+            Dim lblKAPANIS As Label
+            lblKAPANIS = New Label()
+            lblKAPANIS.Text = "KAPANIŞ"
+            lblKAPANIS.Name = "PZ_ANONS" & i.ToString
+            lblKAPANIS.Location = New Point(X_Baslik, Y_Baslik)
+            lblKAPANIS.AutoSize = True
+            lblKAPANIS.ForeColor = Color.Black
+            PAZAR_KAP_SAAT_LBL(i) = lblKAPANIS
+            PAZAR_GROUPBOX.Controls.Add(lblKAPANIS)
             ' The sums are rounded to Integer the same way, placing the headers at 130, 333 and
             ' 536.
-            xKAPANIS += 203.33333333333334
+            X_Baslik += 203.33333333333334
         Next
 
         '' SIRA LABEL VE ONUN YANI SIRA SIRA DIZI DEGISKENINE ATILAN MASKEDTEXTBOX YAPISINI
         '' KOPYALIYORUM
 
-        Dim SATIR As Integer
-        For SATIR = 1 To 3
+        Dim SUTUN As Integer
+        For SUTUN = 1 To 3
 
             Dim order As Integer
             For order = k To k + 7
-                Dim copyLabel As Label
-                copyLabel = New Label()
+                Dim lbl As Label
+                lbl = New Label()
                 If order < 10 Then
-                    copyLabel.Text = "0" & order.ToString
+                    lbl.Text = "0" & order.ToString
                 Else
-                    copyLabel.Text = order.ToString
+                    lbl.Text = order.ToString
                 End If
-                copyLabel.Name = "PAZARLABEL" & order.ToString
+                lbl.Name = "PAZARLABEL" & order.ToString
                 If order < 10 Then
-                    copyLabel.Location = New Point(labelX - 2, yPosition + 20)
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
                 If order >= 10 Then
-                    copyLabel.Location = New Point(labelX - 2, yPosition + 20)
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
 
-                copyLabel.AutoSize = True
-                copyLabel.ForeColor = Color.Brown
-                PAZAR_SIRA_LBL(order) = copyLabel
-                PAZAR_GROUPBOX.Controls.Add(copyLabel)
+                lbl.AutoSize = True
+                lbl.ForeColor = Color.Brown
+                PAZAR_SIRA_LBL(order) = lbl
+                PAZAR_GROUPBOX.Controls.Add(lbl)
 
 
                 '''' MASKEDTEXTBOX BUTONLARI
 
 
-                Dim NewMaskedText As New MaskedTextBox
-                NewMaskedText.Name = "AC_SAAT" & order.ToString
+                Dim AC_SAAT As New MaskedTextBox
+                AC_SAAT.Name = "AC_SAAT" & order.ToString
                 ' The mask takes two digits each for hours, minutes and seconds. It does not limit
                 ' their range, so 99:99:99 can be typed.
-                NewMaskedText.Mask = "00:00:00"
-                NewMaskedText.Location = New Point(textBoxX, yPosition + 12)
-                NewMaskedText.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                NewMaskedText.BackColor = Color.Wheat
-                NewMaskedText.ForeColor = Color.Navy
-                NewMaskedText.TextAlign = HorizontalAlignment.Center
-                NewMaskedText.Width = 82
-                NewMaskedText.Height = 23
-                PAZAR_AC_SAAT_MTB(order) = NewMaskedText
-                PAZAR_GROUPBOX.Controls.Add(NewMaskedText)
+                AC_SAAT.Mask = "00:00:00"
+                AC_SAAT.Location = New Point(textBoxX, yPosition + 12)
+                AC_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                AC_SAAT.BackColor = Color.Wheat
+                AC_SAAT.ForeColor = Color.Navy
+                AC_SAAT.TextAlign = HorizontalAlignment.Center
+                AC_SAAT.Width = 82
+                AC_SAAT.Height = 23
+                PAZAR_AC_SAAT_MTB(order) = AC_SAAT
+                PAZAR_GROUPBOX.Controls.Add(AC_SAAT)
 
-                Dim NewMaskedText1 As New MaskedTextBox
-                NewMaskedText1.Name = "PAZARSAAT" & order.ToString
+                Dim KAP_SAAT As New MaskedTextBox
+                KAP_SAAT.Name = "PAZARSAAT" & order.ToString
 
-                NewMaskedText1.Mask = "00:00:00"
-                NewMaskedText1.Location = New Point(textBoxX + 90, yPosition + 12)
-                NewMaskedText1.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
-                NewMaskedText1.BackColor = Color.Violet
-                NewMaskedText1.ForeColor = Color.Black
-                NewMaskedText1.TextAlign = HorizontalAlignment.Center
-                NewMaskedText1.Width = 82
-                NewMaskedText1.Height = 23
-                PAZAR_KAP_SAAT_MTB(order) = NewMaskedText1
-                PAZAR_GROUPBOX.Controls.Add(NewMaskedText1)
+                KAP_SAAT.Mask = "00:00:00"
+                KAP_SAAT.Location = New Point(textBoxX + 90, yPosition + 12)
+                KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
+                KAP_SAAT.BackColor = Color.Violet
+                KAP_SAAT.ForeColor = Color.Black
+                KAP_SAAT.TextAlign = HorizontalAlignment.Center
+                KAP_SAAT.Width = 82
+                KAP_SAAT.Height = 23
+                PAZAR_KAP_SAAT_MTB(order) = KAP_SAAT
+                PAZAR_GROUPBOX.Controls.Add(KAP_SAAT)
                 ' Rows are 29 px apart (spacing + 4), starting from y 30.
                 yPosition = yPosition + (spacing + 4)
 
