@@ -100,7 +100,7 @@ Partial Public Class Form1
 
     Private Sub PAZARTESI_GIZLE()
 
-        Dim i As Integer ' İNCE SİPER
+        Dim i As Integer
         For i = 1 To 24
             ' Everything is hidden first so that lowering the count also hides rows shown earlier.
             PAZARTESI_AC_SAAT_MTB(i).Visible = False
@@ -132,14 +132,14 @@ Partial Public Class Form1
                 PAZARTESI_AC_SAAT_LBL(3).Visible = True
                 PAZARTESI_KAP_SAAT_LBL(3).Visible = True
             End If
-        Next    ' İNCE SIPER
+        Next
 
     End Sub
 
     Private Sub PAZARTESI_DEGISKENLERDEKI_VERILERI_MASKEDTEXTBOXA_AKTAR()
-        Dim AC_SA, AC_DA, AC_SN, KA_SA, KA_DA, KA_SN As String 'KALIN SIPER
+        Dim AC_SA, AC_DA, AC_SN, KA_SA, KA_DA, KA_SN As String
 
-        Dim i As Integer    '        İNCE SIPER
+        Dim i As Integer
         For i = 1 To 24
             ' "D2" pads to two digits (7 becomes "07"), keeping the fixed HH:MM:SS layout that the
             ' reading routine indexes into.
@@ -152,7 +152,7 @@ Partial Public Class Form1
 
             PAZARTESI_AC_SAAT_MTB(i).Text = AC_SA & ":" & AC_DA & ":" & AC_SN
             PAZARTESI_KAP_SAAT_MTB(i).Text = KA_SA & ":" & KA_DA & ":" & KA_SN
-        Next    'İNCE SIPER
+        Next
 
     End Sub
 

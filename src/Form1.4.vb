@@ -1,10 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ' PAZARTESI ' 
-
-    ' CUMA ' 
-
     ''' <summary>
     ''' Parses all 24 CUMA rows, hidden ones included, into the integer arrays and checks their
     ''' ranges.
@@ -41,8 +37,6 @@ Partial Public Class Form1
         Next
 
     End Sub
-
-    ' CUMARTESI ' 
 
     Private Sub CUMARTESI_YUKLEME()
         ' Every load and save uses file number 1, so each closes it before returning, and two of
@@ -84,8 +78,6 @@ Partial Public Class Form1
         FileClose(1)
     End Sub
 
-
-    ' PAZAR ' 
 
     Private Sub PAZAR_YUKLEME()
         If Not IO.File.Exists(Application.StartupPath + "\AC_KAPA_KAYITLAR\PAZAR.txt") Then Exit Sub
@@ -246,7 +238,6 @@ Partial Public Class Form1
 
     End Sub
 
-    ' :: CUMARTESI ::
     Private Sub CUMARTESI_GIZLE()
 
         ' Everything is hidden first, so lowering the count also hides rows that were shown
@@ -285,7 +276,6 @@ Partial Public Class Form1
         Next
     End Sub
 
-    ' :: CUMARTESI ::
     Private Sub CUMARTESI_DEGISKENLERDEKI_VERILERI_MASKEDTEXTBOXA_AKTAR()
         Dim SAAT_S, DAK_S, SN_S As String
         For I = 1 To 24
@@ -334,7 +324,6 @@ Partial Public Class Form1
 
     End Sub
 
-    ' :: PAZAR ::
     Private Sub PAZAR_GIZLE()
 
         For I = 1 To 24
@@ -369,7 +358,6 @@ Partial Public Class Form1
         Next
     End Sub
 
-    ' :: PAZAR ::
     Private Sub PAZAR_DEGISKENLERDEKI_VERILERI_MASKEDTEXTBOXA_AKTAR()
         Dim SAAT_S, DAK_S, SN_S As String
         For I = 1 To 24

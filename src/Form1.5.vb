@@ -1,16 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Grubumuzu Oluşturuyoruz
-
-    'Grubumuzu Oluşturuyoruz
-
-    'Grubumuzu Oluşturuyoruz
-
-    'Grubumuzu Oluşturuyoruz
-
-    'Grubumuzu Oluşturuyoruz
-
     ''' <summary>
     ''' Builds the SALI panel: three AÇILIŞ and three KAPANIŞ headers, then 24 numbered rows of
     ''' opening and closing time boxes, eight per column. Each call adds a new panel and overwrites
