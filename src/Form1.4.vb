@@ -181,7 +181,7 @@ Partial Public Class Form1
 
                 SIRA_NUMARASI = New Label
                 ' Row numbers below 10 get a leading zero, e.g. "07".
-                If T < 10 Then SIRA_NUMARASI.Text = "0" & (T.ToString) Else SIRA_NUMARASI.Text = (T.ToString)
+                If T < 10 Then SIRA_NUMARASI.Text = "0" & T.ToString Else SIRA_NUMARASI.Text = T.ToString
                 SIRA_NUMARASI.Name = "PAZARTESILABEL" & T.ToString
                 If T < 10 Then SIRA_NUMARASI.Location = New Point(labelX - 2, yPosition + 20)
                 If T >= 10 Then SIRA_NUMARASI.Location = New Point(labelX - 2, yPosition + 20)

@@ -8,14 +8,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub SALI_DIZ()
         Dim gp As New GroupBox          'Her seferinde New GroupBox oluşturuluyor .
-        gp.Text = ("SALI")           'Başlığa ulaşmak için  
+        gp.Text = "SALI"           'Başlığa ulaşmak için  
         ' All five day panels use this same location and size, so they cover exactly the same
         ' rectangle.
         gp.Location = New Point(8, 20)             'Pozisyon Veriyoruz .
         gp.Size = New Size(620, 290)
         SALI_GROUPBOX = gp
         Me.Controls.Add(gp)
-        Dim i As Integer = Nothing
+        Dim i As Integer
         Dim lblX As Integer = 45
         Dim lblY As Integer = 20
         spacing = 25
@@ -30,8 +30,8 @@ Partial Public Class Form1
         ' and 440.
         For i = 1 To 3
             Dim lblACILIS As New Label
-            lblACILIS.Text = ("AÇILIŞ")
-            lblACILIS.Name = ("SL_SAAT" + i.ToString())
+            lblACILIS.Text = "AÇILIŞ"
+            lblACILIS.Name = "SL_SAAT" + i.ToString()
 
             lblACILIS.Location = New Point(lblX, lblY)
             lblACILIS.AutoSize = True
@@ -48,8 +48,8 @@ Partial Public Class Form1
         lblX = 130
         For i = 1 To 3
             Dim lblKAPANIS As New Label
-            lblKAPANIS.Text = ("KAPANIŞ")
-            lblKAPANIS.Name = ("SL_ANONS" + i.ToString())
+            lblKAPANIS.Text = "KAPANIŞ"
+            lblKAPANIS.Name = "SL_ANONS" + i.ToString()
             lblKAPANIS.Location = New Point(lblX, lblY)
             lblKAPANIS.AutoSize = True
             lblKAPANIS.ForeColor = Color.Black
@@ -64,15 +64,12 @@ Partial Public Class Form1
         ' Three columns of eight rows each. With k at 1, 9 and 17, the range k to k + 7 gives rows
         ' 1–8, 9–16 and 17–24.
         For t = 1 To 3
-            Dim a As Integer = k
-            Dim cu As Integer = k + 7
-
-            For n = a To cu
+            For n = k To k + 7
                 Dim lbl As New Label
 
                 ' Single-digit row numbers are zero-padded so every row label has two characters,
                 ' "01" to "24".
-                If (n < 10) Then
+                If n < 10 Then
                     lbl.Text = "0" & n.ToString()
                 Else
                     lbl.Text = n.ToString()
@@ -80,12 +77,12 @@ Partial Public Class Form1
 
                 lbl.Name = "SALILABEL" & n.ToString()
 
-                If (n < 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n < 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
-                If (n >= 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n >= 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
                 lbl.AutoSize = True
@@ -99,16 +96,16 @@ Partial Public Class Form1
                 AC_SAAT.Name = "AC_SAAT" & n.ToString()
                 ' Each 0 in the mask takes one required digit, with the colons fixed. The mask
                 ' limits input to six digits only, not to valid clock values, so 99:99:99 fits it.
-                AC_SAAT.Mask = ("00:00:00")
+                AC_SAAT.Mask = "00:00:00"
                 ' The box top sits at yPosition + 12, while the row number label sits at yPosition
                 ' + 20.
-                AC_SAAT.Location = New Point(textBoxX, (yPosition + 12))
+                AC_SAAT.Location = New Point(textBoxX, yPosition + 12)
                 AC_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 AC_SAAT.BackColor = Color.Wheat
                 AC_SAAT.ForeColor = Color.Navy
                 AC_SAAT.TextAlign = HorizontalAlignment.Center
-                AC_SAAT.Width = (82)
-                AC_SAAT.Height = (23)
+                AC_SAAT.Width = 82
+                AC_SAAT.Height = 23
 
                 SALI_AC_SAAT_MTB(n) = AC_SAAT
                 SALI_GROUPBOX.Controls.Add(AC_SAAT)
@@ -117,24 +114,24 @@ Partial Public Class Form1
 
 
                 KAP_SAAT.Name = "SALISAAT" & n.ToString()
-                KAP_SAAT.Mask = ("00:00:00")
+                KAP_SAAT.Mask = "00:00:00"
                 ' The closing box starts 90 px right of the opening box, and the width of 82
                 ' leaves an 8 px gap. In the last column it ends at 440 + 90 + 82 = 612, inside
                 ' the 620 px wide panel.
-                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Location = New Point(textBoxX + 90, yPosition + 12)
                 KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 KAP_SAAT.BackColor = Color.Violet
                 KAP_SAAT.ForeColor = Color.Black
                 KAP_SAAT.TextAlign = HorizontalAlignment.Center
-                KAP_SAAT.Width = (82)
-                KAP_SAAT.Height = (23)
+                KAP_SAAT.Width = 82
+                KAP_SAAT.Height = 23
 
                 SALI_KAP_SAAT_MTB(n) = KAP_SAAT
                 SALI_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Rows are 29 px apart: 30, 59, … up to 30 + 7 × 29 = 233. The last row's boxes
                 ' span 245 to 268, inside the 290 px high panel.
-                yPosition += (spacing + 4)
+                yPosition += spacing + 4
             Next
 
             ' Each column is 205 px to the right of the previous one. The opening boxes start at
@@ -156,12 +153,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub CARSAMBA_DIZ()
         Dim gp As New GroupBox          'Her seferinde New GroupBox oluşturuluyor .
-        gp.Text = ("CARSAMBA")           'Başlığa ulaşmak için  
+        gp.Text = "CARSAMBA"           'Başlığa ulaşmak için  
         gp.Location = New Point(8, 20)             'Pozisyon Veriyoruz .
         gp.Size = New Size(620, 290)
         CARSAMBA_GROUPBOX = gp
         Me.Controls.Add(gp)
-        Dim i As Integer = Nothing
+        Dim i As Integer
         Dim lblX As Integer = 45
         Dim lblY As Integer = 20
         spacing = 25
@@ -173,8 +170,8 @@ Partial Public Class Form1
 
         For i = 1 To 3
             Dim lblACILIS As New Label
-            lblACILIS.Text = ("AÇILIŞ")
-            lblACILIS.Name = ("CRS_SAAT" + i.ToString())
+            lblACILIS.Text = "AÇILIŞ"
+            lblACILIS.Name = "CRS_SAAT" + i.ToString()
 
             lblACILIS.Location = New Point(lblX, lblY)
             lblACILIS.AutoSize = True
@@ -189,8 +186,8 @@ Partial Public Class Form1
         lblX = 130
         For i = 1 To 3
             Dim lblKAPANIS As New Label
-            lblKAPANIS.Text = ("KAPANIŞ")
-            lblKAPANIS.Name = ("CRS_ANONS" + i.ToString())
+            lblKAPANIS.Text = "KAPANIŞ"
+            lblKAPANIS.Name = "CRS_ANONS" + i.ToString()
             lblKAPANIS.Location = New Point(lblX, lblY)
             lblKAPANIS.AutoSize = True
             lblKAPANIS.ForeColor = Color.Black
@@ -204,13 +201,10 @@ Partial Public Class Form1
         Dim n As Integer
         ' Gives rows 1–8, 9–16 and 17–24 in three columns, as in SALI_DIZ.
         For t = 1 To 3
-            Dim a As Integer = k
-            Dim cu As Integer = k + 7
-
-            For n = a To cu
+            For n = k To k + 7
                 Dim lbl As New Label
 
-                If (n < 10) Then
+                If n < 10 Then
                     lbl.Text = "0" & n.ToString()
                 Else
                     lbl.Text = n.ToString()
@@ -218,12 +212,12 @@ Partial Public Class Form1
 
                 lbl.Name = "CARSAMBALABEL" & n.ToString()
 
-                If (n < 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n < 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
-                If (n >= 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n >= 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
                 lbl.AutoSize = True
@@ -235,14 +229,14 @@ Partial Public Class Form1
                 Dim AC_SAAT As New MaskedTextBox
 
                 AC_SAAT.Name = "AC_SAAT" & n.ToString()
-                AC_SAAT.Mask = ("00:00:00")
-                AC_SAAT.Location = New Point(textBoxX, (yPosition + 12))
+                AC_SAAT.Mask = "00:00:00"
+                AC_SAAT.Location = New Point(textBoxX, yPosition + 12)
                 AC_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 AC_SAAT.BackColor = Color.Wheat
                 AC_SAAT.ForeColor = Color.Navy
                 AC_SAAT.TextAlign = HorizontalAlignment.Center
-                AC_SAAT.Width = (82)
-                AC_SAAT.Height = (23)
+                AC_SAAT.Width = 82
+                AC_SAAT.Height = 23
 
                 CARSAMBA_AC_SAAT_MTB(n) = AC_SAAT
                 CARSAMBA_GROUPBOX.Controls.Add(AC_SAAT)
@@ -251,21 +245,21 @@ Partial Public Class Form1
 
 
                 KAP_SAAT.Name = "CARSAMBASAAT" & n.ToString()
-                KAP_SAAT.Mask = ("00:00:00")
-                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Mask = "00:00:00"
+                KAP_SAAT.Location = New Point(textBoxX + 90, yPosition + 12)
                 KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 KAP_SAAT.BackColor = Color.Violet
                 KAP_SAAT.ForeColor = Color.Black
                 KAP_SAAT.TextAlign = HorizontalAlignment.Center
-                KAP_SAAT.Width = (82)
-                KAP_SAAT.Height = (23)
+                KAP_SAAT.Width = 82
+                KAP_SAAT.Height = 23
 
                 CARSAMBA_KAP_SAAT_MTB(n) = KAP_SAAT
                 CARSAMBA_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Uses the same 29 px row pitch as SALI_DIZ, so all eight rows fit in the 290 px
                 ' panel.
-                yPosition += (spacing + 4)
+                yPosition += spacing + 4
             Next
 
             labelX = labelX + 205
@@ -283,12 +277,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub PERSEMBE_DIZ()
         Dim gp As New GroupBox          'Her seferinde New GroupBox oluşturuluyor .
-        gp.Text = ("PERSEMBE")           'Başlığa ulaşmak için  
+        gp.Text = "PERSEMBE"           'Başlığa ulaşmak için  
         gp.Location = New Point(8, 20)             'Pozisyon Veriyoruz .
         gp.Size = New Size(620, 290)
         PERSEMBE_GROUPBOX = gp
         Me.Controls.Add(gp)
-        Dim i As Integer = Nothing
+        Dim i As Integer
         Dim lblX As Integer = 45
         Dim lblY As Integer = 20
         spacing = 25
@@ -300,8 +294,8 @@ Partial Public Class Form1
 
         For i = 1 To 3
             Dim lblACILIS As New Label
-            lblACILIS.Text = ("AÇILIŞ")
-            lblACILIS.Name = ("PRS_SAAT" + i.ToString())
+            lblACILIS.Text = "AÇILIŞ"
+            lblACILIS.Name = "PRS_SAAT" + i.ToString()
 
             lblACILIS.Location = New Point(lblX, lblY)
             lblACILIS.AutoSize = True
@@ -316,8 +310,8 @@ Partial Public Class Form1
         lblX = 130
         For i = 1 To 3
             Dim lblKAPANIS As New Label
-            lblKAPANIS.Text = ("KAPANIŞ")
-            lblKAPANIS.Name = ("PRS_ANONS" + i.ToString())
+            lblKAPANIS.Text = "KAPANIŞ"
+            lblKAPANIS.Name = "PRS_ANONS" + i.ToString()
             lblKAPANIS.Location = New Point(lblX, lblY)
             lblKAPANIS.AutoSize = True
             lblKAPANIS.ForeColor = Color.Black
@@ -331,13 +325,10 @@ Partial Public Class Form1
         Dim n As Integer
         ' Gives rows 1–8, 9–16 and 17–24 in three columns, as in SALI_DIZ.
         For t = 1 To 3
-            Dim a As Integer = k
-            Dim cu As Integer = k + 7
-
-            For n = a To cu
+            For n = k To k + 7
                 Dim lbl As New Label
 
-                If (n < 10) Then
+                If n < 10 Then
                     lbl.Text = "0" & n.ToString()
                 Else
                     lbl.Text = n.ToString()
@@ -345,12 +336,12 @@ Partial Public Class Form1
 
                 lbl.Name = "PERSEMBELABEL" & n.ToString()
 
-                If (n < 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n < 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
-                If (n >= 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n >= 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
                 lbl.AutoSize = True
@@ -362,14 +353,14 @@ Partial Public Class Form1
                 Dim AC_SAAT As New MaskedTextBox
 
                 AC_SAAT.Name = "AC_SAAT" & n.ToString()
-                AC_SAAT.Mask = ("00:00:00")
-                AC_SAAT.Location = New Point(textBoxX, (yPosition + 12))
+                AC_SAAT.Mask = "00:00:00"
+                AC_SAAT.Location = New Point(textBoxX, yPosition + 12)
                 AC_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 AC_SAAT.BackColor = Color.Wheat
                 AC_SAAT.ForeColor = Color.Navy
                 AC_SAAT.TextAlign = HorizontalAlignment.Center
-                AC_SAAT.Width = (82)
-                AC_SAAT.Height = (23)
+                AC_SAAT.Width = 82
+                AC_SAAT.Height = 23
 
                 PERSEMBE_AC_SAAT_MTB(n) = AC_SAAT
                 PERSEMBE_GROUPBOX.Controls.Add(AC_SAAT)
@@ -378,21 +369,21 @@ Partial Public Class Form1
 
 
                 KAP_SAAT.Name = "PERSEMBESAAT" & n.ToString()
-                KAP_SAAT.Mask = ("00:00:00")
-                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Mask = "00:00:00"
+                KAP_SAAT.Location = New Point(textBoxX + 90, yPosition + 12)
                 KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 KAP_SAAT.BackColor = Color.Violet
                 KAP_SAAT.ForeColor = Color.Black
                 KAP_SAAT.TextAlign = HorizontalAlignment.Center
-                KAP_SAAT.Width = (82)
-                KAP_SAAT.Height = (23)
+                KAP_SAAT.Width = 82
+                KAP_SAAT.Height = 23
 
                 PERSEMBE_KAP_SAAT_MTB(n) = KAP_SAAT
                 PERSEMBE_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Uses the same 29 px row pitch as SALI_DIZ, so all eight rows fit in the 290 px
                 ' panel.
-                yPosition += (spacing + 4)
+                yPosition += spacing + 4
             Next
 
             labelX = labelX + 205
@@ -410,12 +401,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub CUMA_DIZ()
         Dim gp As New GroupBox          'Her seferinde New GroupBox oluşturuluyor .
-        gp.Text = ("CUMA")           'Başlığa ulaşmak için  
+        gp.Text = "CUMA"           'Başlığa ulaşmak için  
         gp.Location = New Point(8, 20)             'Pozisyon Veriyoruz .
         gp.Size = New Size(620, 290)
         CUMA_GROUPBOX = gp
         Me.Controls.Add(gp)
-        Dim i As Integer = Nothing
+        Dim i As Integer
         Dim lblX As Integer = 45
         Dim lblY As Integer = 20
         spacing = 25
@@ -427,8 +418,8 @@ Partial Public Class Form1
 
         For i = 1 To 3
             Dim lblACILIS As New Label
-            lblACILIS.Text = ("AÇILIŞ")
-            lblACILIS.Name = ("C_SAAT" + i.ToString())
+            lblACILIS.Text = "AÇILIŞ"
+            lblACILIS.Name = "C_SAAT" + i.ToString()
 
             lblACILIS.Location = New Point(lblX, lblY)
             lblACILIS.AutoSize = True
@@ -443,8 +434,8 @@ Partial Public Class Form1
         lblX = 130
         For i = 1 To 3
             Dim lblKAPANIS As New Label
-            lblKAPANIS.Text = ("KAPANIŞ")
-            lblKAPANIS.Name = ("C_ANONS" + i.ToString())
+            lblKAPANIS.Text = "KAPANIŞ"
+            lblKAPANIS.Name = "C_ANONS" + i.ToString()
             lblKAPANIS.Location = New Point(lblX, lblY)
             lblKAPANIS.AutoSize = True
             lblKAPANIS.ForeColor = Color.Black
@@ -458,13 +449,10 @@ Partial Public Class Form1
         Dim n As Integer
         ' Gives rows 1–8, 9–16 and 17–24 in three columns, as in SALI_DIZ.
         For t = 1 To 3
-            Dim a As Integer = k
-            Dim cu As Integer = k + 7
-
-            For n = a To cu
+            For n = k To k + 7
                 Dim lbl As New Label
 
-                If (n < 10) Then
+                If n < 10 Then
                     lbl.Text = "0" & n.ToString()
                 Else
                     lbl.Text = n.ToString()
@@ -472,12 +460,12 @@ Partial Public Class Form1
 
                 lbl.Name = "CUMALABEL" & n.ToString()
 
-                If (n < 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n < 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
-                If (n >= 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n >= 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
                 lbl.AutoSize = True
@@ -489,14 +477,14 @@ Partial Public Class Form1
                 Dim AC_SAAT As New MaskedTextBox
 
                 AC_SAAT.Name = "AC_SAAT" & n.ToString()
-                AC_SAAT.Mask = ("00:00:00")
-                AC_SAAT.Location = New Point(textBoxX, (yPosition + 12))
+                AC_SAAT.Mask = "00:00:00"
+                AC_SAAT.Location = New Point(textBoxX, yPosition + 12)
                 AC_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 AC_SAAT.BackColor = Color.Wheat
                 AC_SAAT.ForeColor = Color.Navy
                 AC_SAAT.TextAlign = HorizontalAlignment.Center
-                AC_SAAT.Width = (82)
-                AC_SAAT.Height = (23)
+                AC_SAAT.Width = 82
+                AC_SAAT.Height = 23
 
                 CUMA_AC_SAAT_MTB(n) = AC_SAAT
                 CUMA_GROUPBOX.Controls.Add(AC_SAAT)
@@ -505,21 +493,21 @@ Partial Public Class Form1
 
 
                 KAP_SAAT.Name = "CUMASAAT" & n.ToString()
-                KAP_SAAT.Mask = ("00:00:00")
-                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Mask = "00:00:00"
+                KAP_SAAT.Location = New Point(textBoxX + 90, yPosition + 12)
                 KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 KAP_SAAT.BackColor = Color.Violet
                 KAP_SAAT.ForeColor = Color.Black
                 KAP_SAAT.TextAlign = HorizontalAlignment.Center
-                KAP_SAAT.Width = (82)
-                KAP_SAAT.Height = (23)
+                KAP_SAAT.Width = 82
+                KAP_SAAT.Height = 23
 
                 CUMA_KAP_SAAT_MTB(n) = KAP_SAAT
                 CUMA_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Uses the same 29 px row pitch as SALI_DIZ, so all eight rows fit in the 290 px
                 ' panel.
-                yPosition += (spacing + 4)
+                yPosition += spacing + 4
             Next
 
             labelX = labelX + 205
@@ -538,12 +526,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub CUMARTESI_DIZ()
         Dim gp As New GroupBox          'Her seferinde New GroupBox oluşturuluyor .
-        gp.Text = ("CUMARTESI")           'Başlığa ulaşmak için  
+        gp.Text = "CUMARTESI"           'Başlığa ulaşmak için  
         gp.Location = New Point(8, 20)             'Pozisyon Veriyoruz .
         gp.Size = New Size(620, 290)
         CUMARTESI_GROUPBOX = gp
         Me.Controls.Add(gp)
-        Dim i As Integer = Nothing
+        Dim i As Integer
         Dim lblX As Integer = 45
         Dim lblY As Integer = 20
         spacing = 25
@@ -555,8 +543,8 @@ Partial Public Class Form1
 
         For i = 1 To 3
             Dim lblACILIS As New Label
-            lblACILIS.Text = ("AÇILIŞ")
-            lblACILIS.Name = ("CT_SAAT" + i.ToString())
+            lblACILIS.Text = "AÇILIŞ"
+            lblACILIS.Name = "CT_SAAT" + i.ToString()
 
             lblACILIS.Location = New Point(lblX, lblY)
             lblACILIS.AutoSize = True
@@ -571,8 +559,8 @@ Partial Public Class Form1
         lblX = 130
         For i = 1 To 3
             Dim lblKAPANIS As New Label
-            lblKAPANIS.Text = ("KAPANIŞ")
-            lblKAPANIS.Name = ("CT_ANONS" + i.ToString())
+            lblKAPANIS.Text = "KAPANIŞ"
+            lblKAPANIS.Name = "CT_ANONS" + i.ToString()
             lblKAPANIS.Location = New Point(lblX, lblY)
             lblKAPANIS.AutoSize = True
             lblKAPANIS.ForeColor = Color.Black
@@ -586,13 +574,10 @@ Partial Public Class Form1
         Dim n As Integer
         ' Gives rows 1–8, 9–16 and 17–24 in three columns, as in SALI_DIZ.
         For t = 1 To 3
-            Dim a As Integer = k
-            Dim cu As Integer = k + 7
-
-            For n = a To cu
+            For n = k To k + 7
                 Dim lbl As New Label
 
-                If (n < 10) Then
+                If n < 10 Then
                     lbl.Text = "0" & n.ToString()
                 Else
                     lbl.Text = n.ToString()
@@ -600,12 +585,12 @@ Partial Public Class Form1
 
                 lbl.Name = "CUMARTESILABEL" & n.ToString()
 
-                If (n < 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n < 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
-                If (n >= 10) Then
-                    lbl.Location = New Point((labelX - 2), (yPosition + 20))
+                If n >= 10 Then
+                    lbl.Location = New Point(labelX - 2, yPosition + 20)
                 End If
 
                 lbl.AutoSize = True
@@ -617,14 +602,14 @@ Partial Public Class Form1
                 Dim AC_SAAT As New MaskedTextBox
 
                 AC_SAAT.Name = "AC_SAAT" & n.ToString()
-                AC_SAAT.Mask = ("00:00:00")
-                AC_SAAT.Location = New Point(textBoxX, (yPosition + 12))
+                AC_SAAT.Mask = "00:00:00"
+                AC_SAAT.Location = New Point(textBoxX, yPosition + 12)
                 AC_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 AC_SAAT.BackColor = Color.Wheat
                 AC_SAAT.ForeColor = Color.Navy
                 AC_SAAT.TextAlign = HorizontalAlignment.Center
-                AC_SAAT.Width = (82)
-                AC_SAAT.Height = (23)
+                AC_SAAT.Width = 82
+                AC_SAAT.Height = 23
 
                 CUMARTESI_AC_SAAT_MTB(n) = AC_SAAT
                 CUMARTESI_GROUPBOX.Controls.Add(AC_SAAT)
@@ -633,21 +618,21 @@ Partial Public Class Form1
 
 
                 KAP_SAAT.Name = "CUMARTESISAAT" & n.ToString()
-                KAP_SAAT.Mask = ("00:00:00")
-                KAP_SAAT.Location = New Point((textBoxX + 90), (yPosition + 12))
+                KAP_SAAT.Mask = "00:00:00"
+                KAP_SAAT.Location = New Point(textBoxX + 90, yPosition + 12)
                 KAP_SAAT.Font = New Font("Microsoft Sans Serif", 13, FontStyle.Bold)
                 KAP_SAAT.BackColor = Color.Violet
                 KAP_SAAT.ForeColor = Color.Black
                 KAP_SAAT.TextAlign = HorizontalAlignment.Center
-                KAP_SAAT.Width = (82)
-                KAP_SAAT.Height = (23)
+                KAP_SAAT.Width = 82
+                KAP_SAAT.Height = 23
 
                 CUMARTESI_KAP_SAAT_MTB(n) = KAP_SAAT
                 CUMARTESI_GROUPBOX.Controls.Add(KAP_SAAT)
 
                 ' Uses the same 29 px row pitch as SALI_DIZ, so all eight rows fit in the 290 px
                 ' panel.
-                yPosition += (spacing + 4)
+                yPosition += spacing + 4
             Next
 
             labelX = labelX + 205

@@ -1,4 +1,3 @@
-Imports System.IO.Ports
 Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -47,7 +46,7 @@ Partial Public Class Form1
             PAZAR_GROUPBOX.Controls.Add(lblACILIS)
             ' X_Baslik is an Integer, so each sum is rounded: 45 + 206.67 gives 252, then 458.67
             ' gives 459.
-            X_Baslik += 205 + 1.66666666666667
+            X_Baslik += 206.66666666666666
 
         Next
 
@@ -511,22 +510,15 @@ Partial Public Class Form1
                 Thread.Sleep(15)
             Next
 
-            Dim x As Integer
-            x = 0
             Dim Tampon_Okunan_Bayt As Integer
 
             ' Only counts the bytes already received. Nothing is read, so the bytes stay in the
             ' buffer.
             Tampon_Okunan_Bayt = SerialPort1.BytesToRead
 
-            ' A VB For loop leaves its counter one past the end value, or at the start value when
-            ' the loop does not run, so x ends as bytes waiting plus 1. For example, 0 bytes give
-            ' 1 and 3 bytes give 4.
-            For x = 1 To Tampon_Okunan_Bayt
-            Next x
             ' The upload goes ahead only with at least 3 bytes waiting in the input buffer. With 2
-            ' bytes, x = 3, which counts as no device.
-            If x > 3 Then
+            ' bytes, it counts as no device.
+            If Tampon_Okunan_Bayt >= 3 Then
                 PAZARTESI_KAYITLARI_YOLLA()
                 ProgressBar1.Value = ProgressBar1.Value + 30
                 SALI_KAYITLARI_YOLLA()
