@@ -101,7 +101,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKU_BUTON.Click
 
         ' Refreshes the port list. An empty port box stops the read before any port is opened.
         COMPORT_AYARLA()
@@ -122,7 +122,7 @@ Partial Public Class Form1
             YUKLENIYOR.Text = "OKUNUYOR"
             YUKLENIYOR.Visible = True
             ProgressBar1.Visible = True
-            Button2.BackColor = Color.OrangeRed
+            OKU_BUTON.BackColor = Color.OrangeRed
             ' The bar starts at 30 and takes eight steps of 30, reaching exactly 270. One more step
             ' would exceed Maximum and throw.
             ProgressBar1.Maximum = 270
@@ -281,7 +281,7 @@ Partial Public Class Form1
                     ProgressBar1.Visible = False
                     YUKLENIYOR.Visible = False
 
-                    Button2.BackColor = Color.DodgerBlue
+                    OKU_BUTON.BackColor = Color.DodgerBlue
                     SerialPort1.Close()
                     Exit Sub
 
@@ -329,13 +329,13 @@ Partial Public Class Form1
             ProgressBar1.Visible = False
             YUKLENIYOR.Visible = False
 
-            Button2.BackColor = Color.DodgerBlue
+            OKU_BUTON.BackColor = Color.DodgerBlue
             SerialPort1.Close()
         Catch ex As Exception
             ' Any error, a port that cannot be opened included, is reported the same way.
             MsgBox("Cihaz İle Baglantı Yok Zaman Asımı" & vbCrLf & vbCrLf & "TEKNIK DESTEK ICIN:" & vbCrLf & " 0555 000 00 00", , "TIME OUT")
 
-            Button2.BackColor = Color.DodgerBlue
+            OKU_BUTON.BackColor = Color.DodgerBlue
             YUKLENIYOR.Visible = False
             ProgressBar1.Visible = False
             SerialPort1.Close()

@@ -21,7 +21,7 @@ Partial Class Form1
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.COM = New System.Windows.Forms.Label()
         Me.GONDER_BUTON = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.OKU_BUTON = New System.Windows.Forms.Button()
         Me.PAZAR_BT = New System.Windows.Forms.Button()
         Me.CUMARTESI_BT = New System.Windows.Forms.Button()
         Me.GUN_TEXT = New System.Windows.Forms.TextBox()
@@ -181,16 +181,16 @@ Partial Class Form1
         Me.GONDER_BUTON.Text = "CİHAZA" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "GÖNDER"
         Me.GONDER_BUTON.UseVisualStyleBackColor = False
         '
-        'Button2
+        'OKU_BUTON
         '
-        Me.Button2.BackColor = System.Drawing.Color.DodgerBlue
-        Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.Button2.Location = New System.Drawing.Point(581, 341)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(105, 41)
-        Me.Button2.TabIndex = 440
-        Me.Button2.Text = "CIHAZDAN" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & " OKU"
-        Me.Button2.UseVisualStyleBackColor = False
+        Me.OKU_BUTON.BackColor = System.Drawing.Color.DodgerBlue
+        Me.OKU_BUTON.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.OKU_BUTON.Location = New System.Drawing.Point(581, 341)
+        Me.OKU_BUTON.Name = "OKU_BUTON"
+        Me.OKU_BUTON.Size = New System.Drawing.Size(105, 41)
+        Me.OKU_BUTON.TabIndex = 440
+        Me.OKU_BUTON.Text = "CIHAZDAN" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & " OKU"
+        Me.OKU_BUTON.UseVisualStyleBackColor = False
         '
         'PAZAR_BT
         '
@@ -384,7 +384,7 @@ Partial Class Form1
         Me.Controls.Add(Me.ProgressBar1)
         Me.Controls.Add(Me.COM)
         Me.Controls.Add(Me.GONDER_BUTON)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.OKU_BUTON)
         Me.Controls.Add(Me.PAZAR_BT)
         Me.Controls.Add(Me.CUMARTESI_BT)
         Me.Controls.Add(Me.GUN_TEXT)

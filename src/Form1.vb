@@ -14,7 +14,7 @@ Partial Public Class Form1
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents COM As System.Windows.Forms.Label
     Friend WithEvents GONDER_BUTON As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents OKU_BUTON As System.Windows.Forms.Button
     Friend WithEvents PAZAR_BT As System.Windows.Forms.Button
     Friend WithEvents CUMARTESI_BT As System.Windows.Forms.Button
     Friend WithEvents GUN_TEXT As System.Windows.Forms.TextBox

@@ -63,7 +63,7 @@ Public Class DeviceTests
                 TypeDay(form, day, 5)
             Next
             DeleteDayFiles()
-            Assert.Equal({" OKUMA "}, Messages(AddressOf Find(Of Button)(form, "Button2").PerformClick))
+            Assert.Equal({" OKUMA "}, Messages(AddressOf Find(Of Button)(form, "OKU_BUTON").PerformClick))
 
             For d = 0 To 6
                 Dim day = GUNLER(d)
@@ -100,7 +100,7 @@ Public Class DeviceTests
         Using form = OpenForm(), deviceEnd As New SerialPort(Device.DEVICE_END, 9600)
             deviceEnd.Open()
             Assert.Equal({"BAGLANTI HATA"}, Messages(AddressOf Find(Of Button)(form, "GONDER_BUTON").PerformClick))
-            Assert.Equal({"TIME OUT"}, Messages(AddressOf Find(Of Button)(form, "Button2").PerformClick))
+            Assert.Equal({"TIME OUT"}, Messages(AddressOf Find(Of Button)(form, "OKU_BUTON").PerformClick))
             Assert.True(deviceEnd.BytesToRead > 0)
         End Using
     End Sub
@@ -108,7 +108,7 @@ Public Class DeviceTests
     <Fact>
     Public Sub Read_FromAnErasedDevice_KeepsTheBoxes()
         Using device As New Device(), form = OpenForm({"07:30:15-08:00:00"}, 1)
-            Assert.Equal({"UYARI"}, Messages(AddressOf Find(Of Button)(form, "Button2").PerformClick))
+            Assert.Equal({"UYARI"}, Messages(AddressOf Find(Of Button)(form, "OKU_BUTON").PerformClick))
             Assert.Equal("07:30:15", form.PAZARTESI_AC_SAAT_MTB(1).Text)
             Assert.Equal(1, Combo(form, "PAZARTESI").SelectedIndex)
         End Using
@@ -121,11 +121,11 @@ Public Class DeviceTests
         Try
             Using form = OpenForm()
                 Assert.Equal({"Comport Hata"}, Messages(AddressOf Find(Of Button)(form, "GONDER_BUTON").PerformClick))
-                Assert.Equal({"Comport Hata"}, Messages(AddressOf Find(Of Button)(form, "Button2").PerformClick))
+                Assert.Equal({"Comport Hata"}, Messages(AddressOf Find(Of Button)(form, "OKU_BUTON").PerformClick))
                 ' The port is listed, but the device behind it is gone, so it cannot be opened.
                 Process.Start("ln", "-s /dev/pts/unplugged " & Device.PORT).WaitForExit()
                 Assert.Equal({"TIME OUT"}, Messages(AddressOf Find(Of Button)(form, "GONDER_BUTON").PerformClick))
-                Assert.Equal({"TIME OUT"}, Messages(AddressOf Find(Of Button)(form, "Button2").PerformClick))
+                Assert.Equal({"TIME OUT"}, Messages(AddressOf Find(Of Button)(form, "OKU_BUTON").PerformClick))
             End Using
         Finally
             File.Delete(Device.PORT)
